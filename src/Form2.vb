@@ -7,7 +7,7 @@ Partial Public Class frmデータシート
     ''' <summary>
     ''' LV基本 must hold at least four rows and ListView1 at least one, or the indexed reads throw.
     ''' </summary>
-    Private Sub Cmenu縦断計画_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Cmenu縦断計画_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmenu縦断計画.Click
         Dim f As New frm縦断計画
         ' Column 6 of row 1 records the current view, and CMenuﾊﾞｰﾁｶﾙ_Click compares it against
         ' 縦断図.
@@ -77,7 +77,7 @@ Partial Public Class frmデータシート
         f.ShowDialog()
     End Sub
 
-    Private Sub Cmenu勾配_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Cmenu勾配_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmenu勾配.Click
         Dim f As New frm勾配計画
         ' The gradient step turns off sheet numbering and page navigation, unlike the profile and
         ' cross-section steps.

@@ -14,7 +14,7 @@ Partial Public Class frmデータシート
     ''' Registers this instance as Module1.fデータ. The panel click handlers read and write through
     ''' that field, so they act on whichever form was registered last.
     ''' </summary>
-    Private Sub frmデータシート_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmデータシート_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim fMain As New frmMain
         Module1.fデータ = Me
 
@@ -30,7 +30,7 @@ Partial Public Class frmデータシート
     ''' Any button except the right one toggles the zoom. A right click changes nothing and does not
     ''' repaint.
     ''' </summary>
-    Private Sub Panel1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Panel1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel1.MouseDown
         Dim 高さ As Double
         Dim 幅 As Double = Module1.fデータ.Width
         高さ = Module1.fデータ.Height
@@ -55,7 +55,7 @@ Partial Public Class frmデータシート
         End If
     End Sub
 
-    Private Sub Panel3_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Panel3_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel3.MouseDown
         Dim 高さ As Double
         Dim 幅 As Double = Module1.fデータ.Width
         高さ = Module1.fデータ.Height
@@ -75,7 +75,7 @@ Partial Public Class frmデータシート
         End If
     End Sub
 
-    Private Sub Panel4_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Panel4_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel4.MouseDown
         Dim 高さ As Double
         Dim 幅 As Double = Module1.fデータ.Width
         高さ = Module1.fデータ.Height
@@ -94,7 +94,7 @@ Partial Public Class frmデータシート
         End If
     End Sub
 
-    Private Sub Panel6_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub Panel6_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel6.MouseDown
         Dim 高さ As Double
         Dim 幅 As Double = Module1.fデータ.Width
         高さ = Module1.fデータ.Height
@@ -113,7 +113,7 @@ Partial Public Class frmデータシート
         End If
     End Sub
 
-    Private Sub Cmnuデータ入力_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Cmnuデータ入力_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmnuデータ入力.Click
         Dim fデータ入力 As New frmデータ入力
 
         ' Only Panel1 stays visible, so the dialog opens on the first preview.
@@ -127,7 +127,7 @@ Partial Public Class frmデータシート
         fデータ入力.ShowDialog()
     End Sub
 
-    Private Sub Cmnu横断計画_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Cmnu横断計画_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmnu横断計画.Click
         Dim f横断計画 As New frm横断計画
         Module1.fデータ.LV基本.Items(1).SubItems(6).Text = "横断図"
         ' This cell is set to "50" on every open, so any earlier value is replaced.

@@ -7,7 +7,7 @@ Partial Public Class frmデータシート
     ''' counts, and ListView1 holds one 0-based row per station. Column 5 of a station row is its
     ''' distance from the previous station.
     ''' </summary>
-    Private Sub Panel3_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub Panel3_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel3.Paint
 
         Dim i As Integer
         Dim 距離 As String

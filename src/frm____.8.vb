@@ -116,4 +116,8 @@ Partial Public Class frm横断計画
     ''' </summary>
     Private fMain As frmMain
 
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
 End Class

@@ -1,7 +1,7 @@
 Partial Public Class frmデータシート
     Inherits System.Windows.Forms.Form
 
-    Private Sub Panel6_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub Panel6_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel6.Paint
 
         fMain.StatusLabel1.Text = "操作ヒント"
         fMain.StatusLabel2.Text = "F1 キーでヘルプ表示"

@@ -7,7 +7,7 @@ Partial Public Class frmデータシート
     ''' Runs as the sheet closes; e.Cancel is never set, so the close always goes ahead.
     ''' </summary>
     Private Sub frmデータシート_Closing(ByVal sender As System.Object, _
-         ByVal e As System.ComponentModel.CancelEventArgs)
+         ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         fMain.GBox縦断1.Visible = False
         fMain.ToolBar2図番.Visible = False
 

@@ -10,7 +10,7 @@ Partial Public Class frmデータシート
     ''' Switches the view to cross-section and rebuilds the main window's toolbar from the values
     ''' stored in LV基本. Row 1 column 6 is the view flag that both menu handlers read and write.
     ''' </summary>
-    Private Sub Cmnu横断図_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Cmnu横断図_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmnu横断図.Click
 
         ' Choosing the view that is already active only shows a message. Nothing is reset, so the
         ' current page, sizes and panels stay as they are.
@@ -347,7 +347,7 @@ Partial Public Class frmデータシート
     ''' Switches the view to longitudinal, reading the page counter, side selection and a text value
     ''' from row 3 of LV基本.
     ''' </summary>
-    Private Sub Cmnu縦断図_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Cmnu縦断図_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmnu縦断図.Click
 
         If fデータ.LV基本.Items(1).SubItems(6).Text = "縦断図" Then
             MessageBox.Show("すでに縦断図が表示されています", "HS切削＆オーバーレイ", MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -9,7 +9,7 @@ Partial Public Class frmデータシート
     ''' (s, b) at 133. Cells are read as text and converted implicitly, so a non-numeric cell where
     ''' a number is expected raises InvalidCastException while painting.
     ''' </summary>
-    Private Sub Panel4_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub Panel4_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel4.Paint
 
         Dim asa As Integer
         Dim b As Double

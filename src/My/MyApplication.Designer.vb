@@ -17,7 +17,7 @@ Namespace My
         
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()>  _
         Protected Overrides Sub OnCreateMainForm()
-            Me.MainForm = Global.WindowsApplication1.Form1
+            Me.MainForm = Global.WindowsApplication1.frmMain
         End Sub
     End Class
 End Namespace

@@ -1,0 +1,3 @@
+Public Class frmデータ入力
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class frm横断勾配計画
+    Inherits System.Windows.Forms.Form
+End Class
