@@ -23,11 +23,9 @@ Partial Public Class frmデータシート
             fMain.TB2番号.Visible = True
             fMain.TB2L図面数.Visible = True
             fMain.TB2L図面数1.Visible = True
-            ' VB "/" divides as Double, so Ceiling rounds a partial page up. For example, 61 rows
-            ' give 61 / 30 = 2.03, which shows as 3 pages. CInt throws if the row count text is
-            ' not numeric. A count of 0 shows 0 pages, even though the page number below is set to
-            ' 1.
-            fMain.TB2L図面数.Text = Math.Ceiling(CInt(fデータ.LV基本.Items(1).SubItems(1).Text) / 30)
+            ' A page holds 30 intervals, so n rows fill Ceiling((n - 1) / 30) pages: 61 rows give
+            ' 2 pages. CInt throws if the row count text is not numeric.
+            fMain.TB2L図面数.Text = Math.Ceiling((CInt(fデータ.LV基本.Items(1).SubItems(1).Text) - 1) / 30)
             fMain.TB2番号.Text = "1"
             ' The volume sheet keeps its current page in SubItems(16), and the area sheet keeps
             ' its own in SubItems(17). Switching sheets restarts the selected one at page 1.
@@ -77,7 +75,7 @@ Partial Public Class frmデータシート
             fMain.TB2番号.Visible = True
             fMain.TB2L図面数.Visible = True
             fMain.TB2L図面数1.Visible = True
-            fMain.TB2L図面数.Text = Math.Ceiling(CInt(fデータ.LV基本.Items(1).SubItems(1).Text) / 30)
+            fMain.TB2L図面数.Text = Math.Ceiling((CInt(fデータ.LV基本.Items(1).SubItems(1).Text) - 1) / 30)
             fMain.TB2番号.Text = "1"
             fデータ.LV基本.Items(1).SubItems(17).Text = "1"
             fMain.GBox縦断1.Visible = False

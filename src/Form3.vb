@@ -226,7 +226,7 @@ Public Class frmバーチカル
             縦距 = Format(縦, "0")
             左 = LVﾊﾞｰﾁｶﾙ.SelectedItems(0).SubItems(5).Text - TextBox1.Text / 2
             右 = LVﾊﾞｰﾁｶﾙ.SelectedItems(0).SubItems(5).Text + TextBox1.Text / 2
-            Dim 左p, 右p As String
+            Dim 左p, 右p As Double
             左p = ListView1.Items(P - 1).SubItems(9).Text     '前区間勾配
             右p = ListView1.Items(P).SubItems(9).Text         '当該区間勾配
             '

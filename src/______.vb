@@ -23,7 +23,7 @@ Partial Public Class frmデータシート
 
         ' キャプション
 
-        Me.Text = "数量表" + Chr(12288) + Chr(12288) + fデータ.LV基本.Items(0).SubItems(1).Text
+        Me.Text = "数量表" + ChrW(12288) + ChrW(12288) + fデータ.LV基本.Items(0).SubItems(1).Text
 
 
         ' Far alignment right-aligns the numbers, so an x passed with SF is the right edge of the
@@ -110,21 +110,21 @@ Partial Public Class frmデータシート
 
                 With e.Graphics
                     ' The number in parentheses is the page number IB.
-                    .DrawString("体" & Chr(12288) & "積" & Chr(12288) & "計" & Chr(12288) & "算" & Chr(12288) & "書  ( " + IB.ToString + " )", ﾌｫﾝﾄ14G, Brushes.Black, X1 + 200, Y1 + 15)
+                    .DrawString("体" & ChrW(12288) & "積" & ChrW(12288) & "計" & ChrW(12288) & "算" & ChrW(12288) & "書  ( " + IB.ToString + " )", ﾌｫﾝﾄ14G, Brushes.Black, X1 + 200, Y1 + 15)
 
-                    .DrawString("左" & Chr(12288) & "側" & Chr(12288) & "車" & Chr(12288) & "線", ﾌｫﾝﾄ11G, Brushes.Black, X1 + 275, Y1 + 45)
+                    .DrawString("左" & ChrW(12288) & "側" & ChrW(12288) & "車" & ChrW(12288) & "線", ﾌｫﾝﾄ11G, Brushes.Black, X1 + 275, Y1 + 45)
 
-                    .DrawString("測" & Chr(12288) & Chr(12288) & Chr(12288) & "点", ﾌｫﾝﾄ10G, Brushes.Black, X1 + 30, Y1 + 72)
+                    .DrawString("測" & ChrW(12288) & ChrW(12288) & ChrW(12288) & "点", ﾌｫﾝﾄ10G, Brushes.Black, X1 + 30, Y1 + 72)
                     .DrawString("単距離", ﾌｫﾝﾄ10G, Brushes.Black, X1 + 135, Y1 + 72)
                     .DrawString("断面積", ﾌｫﾝﾄ10G, Brushes.Black, X1 + 210, Y1 + 72)
                     .DrawString("平均断面積", ﾌｫﾝﾄ10G, Brushes.Black, X1 + 272, Y1 + 72)
-                    .DrawString("体   " & Chr(12288) & " 積", ﾌｫﾝﾄ10G, Brushes.Black, X1 + 365, Y1 + 72)
+                    .DrawString("体   " & ChrW(12288) & " 積", ﾌｫﾝﾄ10G, Brushes.Black, X1 + 365, Y1 + 72)
 
-                    .DrawString("右" & Chr(12288) & "側" & Chr(12288) & "車" & Chr(12288) & "線", ﾌｫﾝﾄ11G, Brushes.Black, X1 + 520, Y1 + 45)
+                    .DrawString("右" & ChrW(12288) & "側" & ChrW(12288) & "車" & ChrW(12288) & "線", ﾌｫﾝﾄ11G, Brushes.Black, X1 + 520, Y1 + 45)
 
                     .DrawString("断面積", ﾌｫﾝﾄ10G, Brushes.Black, X1 + 455, Y1 + 72)
                     .DrawString("平均断面積", ﾌｫﾝﾄ10G, Brushes.Black, X1 + 517, Y1 + 72)
-                    .DrawString("体  " & Chr(12288) & "  積", ﾌｫﾝﾄ10G, Brushes.Black, X1 + 610, Y1 + 72)
+                    .DrawString("体  " & ChrW(12288) & "  積", ﾌｫﾝﾄ10G, Brushes.Black, X1 + 610, Y1 + 72)
                 End With
 
                 If IB = 1 Then
@@ -650,14 +650,14 @@ Partial Public Class frmデータシート
 
 
                 With e.Graphics
-                    .DrawString("体" & Chr(12288) & "積" & Chr(12288) & "計" & Chr(12288) & "算" & Chr(12288) & "書  ( " + IB.ToString + " )", ﾌｫﾝﾄ14G, Brushes.Black, X1 + 240, Y1 + 25)
+                    .DrawString("体" & ChrW(12288) & "積" & ChrW(12288) & "計" & ChrW(12288) & "算" & ChrW(12288) & "書  ( " + IB.ToString + " )", ﾌｫﾝﾄ14G, Brushes.Black, X1 + 240, Y1 + 25)
 
-                    .DrawString("測" & Chr(12288) & Chr(12288) & "    " & Chr(12288) & Chr(12288) & "点", ﾌｫﾝﾄ10M, Brushes.Black, X1 + 28, Y1 + 72)
+                    .DrawString("測" & ChrW(12288) & ChrW(12288) & "    " & ChrW(12288) & ChrW(12288) & "点", ﾌｫﾝﾄ10M, Brushes.Black, X1 + 28, Y1 + 72)
                     .DrawString("単距離(m)", ﾌｫﾝﾄ10M, Brushes.Black, X1 + 165, Y1 + 72)
                     .DrawString("断面積(m2)", ﾌｫﾝﾄ10M, Brushes.Black, X1 + 255, Y1 + 72)
                     .DrawString("平均断面積(m2)", ﾌｫﾝﾄ9M, Brushes.Black, X1 + 333, Y1 + 72)
                     .DrawString("体    積(m3)", ﾌｫﾝﾄ10M, Brushes.Black, X1 + 440, Y1 + 72)
-                    .DrawString("摘" & Chr(12288) & Chr(12288) & Chr(12288) & Chr(12288) & Chr(12288) & Chr(12288) & "要", ﾌｫﾝﾄ10M, Brushes.Black, X1 + 560, Y1 + 72)
+                    .DrawString("摘" & ChrW(12288) & ChrW(12288) & ChrW(12288) & ChrW(12288) & ChrW(12288) & ChrW(12288) & "要", ﾌｫﾝﾄ10M, Brushes.Black, X1 + 560, Y1 + 72)
                 End With
 
                 If IB = 1 Then
@@ -778,7 +778,7 @@ Partial Public Class frmデータシート
                         .DrawString(延長計, ﾌｫﾝﾄ10G, Brushes.Black, X1 + 234, Y2 - 68, SF)
                         .DrawString(LR体積計, ﾌｫﾝﾄ10G, Brushes.Black, X1 + 524, Y2 - 68, SF)
 
-                        .DrawString("合" & Chr(12288) & "計", ﾌｫﾝﾄ10G, Brushes.Black, X1 + 15, Y2 - 43)
+                        .DrawString("合" & ChrW(12288) & "計", ﾌｫﾝﾄ10G, Brushes.Black, X1 + 15, Y2 - 43)
                         .DrawString(延長計, ﾌｫﾝﾄ10G, Brushes.Black, X1 + 234, Y2 - 43, SF)
                         .DrawString(LR体積計, ﾌｫﾝﾄ10G, Brushes.Black, X1 + 524, Y2 - 43, SF)
 
@@ -950,7 +950,7 @@ Partial Public Class frmデータシート
                         .DrawString(延長計, ﾌｫﾝﾄ10G, Brushes.Black, X1 + 234, Y2 - 68, SF)
                         .DrawString(LR体積計, ﾌｫﾝﾄ10G, Brushes.Black, X1 + 524, Y2 - 68, SF)
 
-                        .DrawString("累" & Chr(12288) & "計", ﾌｫﾝﾄ10G, Brushes.Black, X1 + 15, Y2 - 43)
+                        .DrawString("累" & ChrW(12288) & "計", ﾌｫﾝﾄ10G, Brushes.Black, X1 + 15, Y2 - 43)
                         .DrawString(延長累計, ﾌｫﾝﾄ10G, Brushes.Black, X1 + 234, Y2 - 43, SF)
                         .DrawString(LR体積累計, ﾌｫﾝﾄ10G, Brushes.Black, X1 + 524, Y2 - 43, SF)
 
@@ -1000,19 +1000,19 @@ Partial Public Class frmデータシート
 
                 With e.Graphics
                     ' The number in parentheses is the page number M.
-                    .DrawString("面" & Chr(12288) & "積" & Chr(12288) & "計" & Chr(12288) & "算" & Chr(12288) & "書  ( " + M.ToString + " )", ﾌｫﾝﾄ14G, Brushes.Black, X1 + 200, Y1 + 15)           'キャプション
+                    .DrawString("面" & ChrW(12288) & "積" & ChrW(12288) & "計" & ChrW(12288) & "算" & ChrW(12288) & "書  ( " + M.ToString + " )", ﾌｫﾝﾄ14G, Brushes.Black, X1 + 200, Y1 + 15)           'キャプション
 
-                    .DrawString("左" & Chr(12288) & "側" & Chr(12288) & "車" & Chr(12288) & "線", ﾌｫﾝﾄ11G, Brushes.Black, X1 + 275, Y1 + 45)
+                    .DrawString("左" & ChrW(12288) & "側" & ChrW(12288) & "車" & ChrW(12288) & "線", ﾌｫﾝﾄ11G, Brushes.Black, X1 + 275, Y1 + 45)
 
-                    .DrawString("測" & Chr(12288) & Chr(12288) & Chr(12288) & "点", ﾌｫﾝﾄ10G, Brushes.Black, X1 + 30, Y1 + 72)
+                    .DrawString("測" & ChrW(12288) & ChrW(12288) & ChrW(12288) & "点", ﾌｫﾝﾄ10G, Brushes.Black, X1 + 30, Y1 + 72)
                     .DrawString("単距離", ﾌｫﾝﾄ10G, Brushes.Black, X1 + 135, Y1 + 72)
-                    .DrawString("幅" & Chr(12288) & "員", ﾌｫﾝﾄ10G, Brushes.Black, X1 + 210, Y1 + 72)
+                    .DrawString("幅" & ChrW(12288) & "員", ﾌｫﾝﾄ10G, Brushes.Black, X1 + 210, Y1 + 72)
                     .DrawString("　平均幅員", ﾌｫﾝﾄ10G, Brushes.Black, X1 + 272, Y1 + 72)
                     .DrawString("面    積", ﾌｫﾝﾄ10G, Brushes.Black, X1 + 365, Y1 + 72)
 
-                    .DrawString("右" & Chr(12288) & "側" & Chr(12288) & "車" & Chr(12288) & "線", ﾌｫﾝﾄ11G, Brushes.Black, X1 + 520, Y1 + 45)
+                    .DrawString("右" & ChrW(12288) & "側" & ChrW(12288) & "車" & ChrW(12288) & "線", ﾌｫﾝﾄ11G, Brushes.Black, X1 + 520, Y1 + 45)
 
-                    .DrawString("幅" & Chr(12288) & "員", ﾌｫﾝﾄ10G, Brushes.Black, X1 + 455, Y1 + 72)
+                    .DrawString("幅" & ChrW(12288) & "員", ﾌｫﾝﾄ10G, Brushes.Black, X1 + 455, Y1 + 72)
                     .DrawString("　平均幅員", ﾌｫﾝﾄ10G, Brushes.Black, X1 + 517, Y1 + 72)
                     .DrawString("面    積", ﾌｫﾝﾄ10G, Brushes.Black, X1 + 610, Y1 + 72)
                 End With
@@ -1387,7 +1387,7 @@ Partial Public Class frmデータシート
                         LR面積累計 = Format(CSng(LRair), "0.000")
                     End If
                     With e.Graphics
-                        .DrawString("小" & Chr(12288) & Chr(12288) & "計", ﾌｫﾝﾄ10G, Brushes.Black, X1 + 5, Y2 - 68)
+                        .DrawString("小" & ChrW(12288) & ChrW(12288) & "計", ﾌｫﾝﾄ10G, Brushes.Black, X1 + 5, Y2 - 68)
                         .DrawString(延長計, ﾌｫﾝﾄ10G, Brushes.Black, X1 + 190, Y2 - 68, SF)
                         .DrawString(L面積計, ﾌｫﾝﾄ10G, Brushes.Black, X1 + 435, Y2 - 68, SF)
                         .DrawString(R面積計, ﾌｫﾝﾄ10G, Brushes.Black, X1 + 680, Y2 - 68, SF)
@@ -1435,14 +1435,14 @@ Partial Public Class frmデータシート
 
 
                 With e.Graphics
-                    .DrawString("面" & Chr(12288) & "積" & Chr(12288) & "計" & Chr(12288) & "算" & Chr(12288) & "書  ( " + M.ToString + " )", ﾌｫﾝﾄ14G, Brushes.Black, X1 + 240, Y1 + 25)
+                    .DrawString("面" & ChrW(12288) & "積" & ChrW(12288) & "計" & ChrW(12288) & "算" & ChrW(12288) & "書  ( " + M.ToString + " )", ﾌｫﾝﾄ14G, Brushes.Black, X1 + 240, Y1 + 25)
 
-                    .DrawString("測" & Chr(12288) & Chr(12288) & "    " & Chr(12288) & Chr(12288) & "点", ﾌｫﾝﾄ10M, Brushes.Black, X1 + 28, Y1 + 72)
+                    .DrawString("測" & ChrW(12288) & ChrW(12288) & "    " & ChrW(12288) & ChrW(12288) & "点", ﾌｫﾝﾄ10M, Brushes.Black, X1 + 28, Y1 + 72)
                     .DrawString("単距離(m)", ﾌｫﾝﾄ10M, Brushes.Black, X1 + 165, Y1 + 72)
-                    .DrawString("幅" & Chr(12288) & "員(m)", ﾌｫﾝﾄ10M, Brushes.Black, X1 + 255, Y1 + 72)
+                    .DrawString("幅" & ChrW(12288) & "員(m)", ﾌｫﾝﾄ10M, Brushes.Black, X1 + 255, Y1 + 72)
                     .DrawString("平均幅員(m)", ﾌｫﾝﾄ10M, Brushes.Black, X1 + 335, Y1 + 72)
                     .DrawString("面    積(m2)", ﾌｫﾝﾄ10M, Brushes.Black, X1 + 440, Y1 + 72)
-                    .DrawString("摘" & Chr(12288) & Chr(12288) & Chr(12288) & Chr(12288) & Chr(12288) & Chr(12288) & "要", ﾌｫﾝﾄ10M, Brushes.Black, X1 + 560, Y1 + 72)
+                    .DrawString("摘" & ChrW(12288) & ChrW(12288) & ChrW(12288) & ChrW(12288) & ChrW(12288) & ChrW(12288) & "要", ﾌｫﾝﾄ10M, Brushes.Black, X1 + 560, Y1 + 72)
                 End With
 
 
@@ -1544,7 +1544,7 @@ Partial Public Class frmデータシート
                         .DrawString(延長計, ﾌｫﾝﾄ10G, Brushes.Black, X1 + 234, Y2 - 43, SF)
                         .DrawString(LR面積計, ﾌｫﾝﾄ10G, Brushes.Black, X1 + 524, Y2 - 43, SF)
 
-                        .DrawString("合" & Chr(12288) & "計", ﾌｫﾝﾄ10G, Brushes.Black, X1 + 15, Y2 - 15)
+                        .DrawString("合" & ChrW(12288) & "計", ﾌｫﾝﾄ10G, Brushes.Black, X1 + 15, Y2 - 15)
                         .DrawString(延長計, ﾌｫﾝﾄ10G, Brushes.Black, X1 + 234, Y2 - 15, SF)
                         .DrawString(LR面積計, ﾌｫﾝﾄ10G, Brushes.Black, X1 + 424, Y2 - 15, SF)
                     End With
@@ -1676,7 +1676,7 @@ Partial Public Class frmデータシート
                         .DrawString(延長計, ﾌｫﾝﾄ10G, Brushes.Black, X1 + 234, Y2 - 43, SF)
                         .DrawString(LR面積計, ﾌｫﾝﾄ10G, Brushes.Black, X1 + 524, Y2 - 43, SF)
 
-                        .DrawString("累" & Chr(12288) & "計", ﾌｫﾝﾄ10G, Brushes.Black, X1 + 15, Y2 - 15)
+                        .DrawString("累" & ChrW(12288) & "計", ﾌｫﾝﾄ10G, Brushes.Black, X1 + 15, Y2 - 15)
                         .DrawString(延長累計, ﾌｫﾝﾄ10G, Brushes.Black, X1 + 234, Y2 - 15, SF)
                         .DrawString(LR面積累計, ﾌｫﾝﾄ10G, Brushes.Black, X1 + 424, Y2 - 15, SF)
                     End With

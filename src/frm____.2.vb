@@ -214,7 +214,7 @@ L0:
         If AscW(e.KeyChar) = 13 Then '改行コード（エンター）の判断
 
             If ListView1.SelectedItems.Count > 0 Then
-                If TextBox3.Text = "" Or TextBox1.Text = "0" Then
+                If TextBox3.Text = "" Or TextBox3.Text = "0" Then
                     ListView1.SelectedItems(0).SubItems(7).Text = ""
                     If ListView1.SelectedItems(0).SubItems(4).Text = "0" Then
                         ListView1.SelectedItems(0).SubItems(1).Text = "NP"

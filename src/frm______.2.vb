@@ -160,7 +160,6 @@ Partial Public Class frmデータシート
             X2 = X1
 
             Y1 = Y - 400
-            Y2 = Math.Round(Y1 - (CSng(jiban) - CSng(fデータ.LV基本.Items(3).SubItems(12).Text)) * 7.875 * tate, 3)
 
             ' A blank or "0" ground value draws no stem; the stem collapses to the datum line.
             If jiban = "" Or jiban = "0" Then

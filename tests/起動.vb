@@ -25,8 +25,11 @@ Module 起動
                                    If f.Modal AndAlso f.Visible AndAlso f.Tag IsNot "済" Then
                                        f.Tag = "済"
                                        記録.Add(f.Text & ":" & 本文(f))
-                                       If 操作 IsNot Nothing Then 操作(f)
-                                       f.Close()
+                                       ' Run outside the tick, so that a window it opens is answered too.
+                                       f.BeginInvoke(Sub()
+                                                         If 操作 IsNot Nothing Then 操作(f)
+                                                         f.Close()
+                                                     End Sub)
                                        Exit For
                                    End If
                                Next
@@ -36,6 +39,13 @@ Module 起動
         t.Stop()
         Return 記録
     End Function
+
+    ''' <summary>
+    ''' Raises a control's event through its protected On... method, as a click or a key would.
+    ''' </summary>
+    Sub 発生(ByVal c As Control, ByVal 名前 As String, ByVal e As EventArgs)
+        c.GetType().GetMethod(名前, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, New Type() {e.GetType()}, Nothing).Invoke(c, New Object() {e})
+    End Sub
 
     ' A message box keeps its text in a private field.
     Private Function 本文(ByVal f As Form) As String
