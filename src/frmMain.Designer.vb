@@ -354,8 +354,10 @@ Partial Class frmMain
         '
         'ToolBar2図番
         '
+        Me.ToolBar2図番.AutoSize = False
         Me.ToolBar2図番.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TB2最前へ, Me.TB2前へ, Me.TB2番号, Me.TB2L図面数1, Me.TB2L図面数, Me.TB2次へ, Me.TB2最終へ, Me.TB2縮小, Me.TB2拡大, Me.TB2ズーム, Me.ToolStripSeparator28, Me.TB2表題サイズ, Me.ToolStripSeparator29, Me.TB2数量表サイズ, Me.ToolStripSeparator30, Me.TB2数量表上下移動, Me.ToolStripSeparator31, Me.TB2文字サイズ, Me.ToolStripSeparator32, Me.TB2作図列数})
         Me.ToolBar2図番.Name = "ToolBar2図番"
+        Me.ToolBar2図番.Size = New System.Drawing.Size(1024, 40)
         Me.ToolBar2図番.TabIndex = 2
         '
         'TB2最前へ

@@ -26,7 +26,7 @@ Partial Class frmデータシート
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Dim ListViewItem1 As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem(New String() {"基本0", "", "", "", "", "", "", "", "50", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", ""})
-        Dim ListViewItem2 As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem(New String() {"基本1", "0", "", "20", "600", "1850", "横断図", "0", "横　断　面　図", "平成○○年度　△△△△線", "舗装修繕工事", "切削オーバーレイ工", "○○市□□地内", "○○県△△土木事務所", "1", "1", "1", "1", "1", "", "0", "0", "0", "", "", "", "", "", "", "", "", "", ""})
+        Dim ListViewItem2 As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem(New String() {"基本1", "0", "", "20", "600", "1850", "横断図", "0", "横　断　面　図", "平成○○年度　△△△△線　　", "舗装修繕工事", "切削オーバーレイ工", "○○市□□地内", "○○県△△土木事務所", "1", "1", "1", "1", "1", "", "0", "0", "0", "", "", "", "", "", "", "", "", "", ""})
         Dim ListViewItem3 As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem(New String() {"基本2", "100", "50", "5", "10", "", "横断面図", "1", "1", "1", "A", "", "", "1", "180", "100", "", "1", "1", "", "2", "1", "", "", "1", "", "", "", "", "", "", "", ""})
         Dim ListViewItem4 As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem(New String() {"基本3", "1A", "縦　断　面　図", "縦断面図", "1.0", "1.0", "1", "1", "500", "100", "2", "1", "0", "0", "0", "0", "0", "0", "0", "0", "0", "0", "0", "0", "0", "0", "0", "0", "0", "0", "0", "0", "0"})
         Dim ListViewItem5 As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem(New String() {"設定0", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", ""})
@@ -78,10 +78,12 @@ Partial Class frmデータシート
         '
         'ListView1
         '
+        Me.ListView1.Location = New System.Drawing.Point(-100, -100)
         Me.ListView1.MultiSelect = False
         Me.ListView1.Name = "ListView1"
+        Me.ListView1.Size = New System.Drawing.Size(10, 10)
         Me.ListView1.TabIndex = 1
-        Me.ListView1.Visible = False
+        Me.ListView1.TabStop = False
         '
         'ListView2
         '

@@ -11,7 +11,7 @@ Partial Public Class frmデータシート
 
     ' 作図の共有変数（Panel3・Panel4・Panel6 の Paint で共用）
     Dim X, Y, X1, Y1, X2, Y2 As Single
-    Dim h As Integer
+    Dim h As Single
     Dim sokuten, sokuten2, NO As String
     Dim 延長計, 延長累計, L体積計, R体積計, LR体積計, L体積累計, R体積累計, LR体積累計 As String
     Dim L面積計, R面積計, LR面積計, L面積累計, R面積累計, LR面積累計 As String
@@ -73,13 +73,13 @@ Partial Public Class frmデータシート
     Dim 紫線2Dot As New Pen(Color.DarkViolet, 2) With {.DashStyle = Drawing2D.DashStyle.Dash}
     Dim 紫線1DDot As New Pen(Color.DarkViolet, 1) With {.DashStyle = Drawing2D.DashStyle.DashDot}
     Dim 紫線15DDot As New Pen(Color.DarkViolet, 1.5) With {.DashStyle = Drawing2D.DashStyle.DashDot}
-    Dim 鼠線1 As New Pen(Color.DarkGray, 1)
-    Dim 鼠線15 As New Pen(Color.DarkGray, 1.5)
-    Dim 鼠線2 As New Pen(Color.DarkGray, 2)
-    Dim 鼠線1Dot As New Pen(Color.DarkGray, 1) With {.DashStyle = Drawing2D.DashStyle.Dash}
-    Dim 鼠線2Dot As New Pen(Color.DarkGray, 2) With {.DashStyle = Drawing2D.DashStyle.Dash}
-    Dim 鼠線1DDot As New Pen(Color.DarkGray, 1) With {.DashStyle = Drawing2D.DashStyle.DashDot}
-    Dim 鼠線15DDot As New Pen(Color.DarkGray, 1.5) With {.DashStyle = Drawing2D.DashStyle.DashDot}
+    Dim 鼠線1 As New Pen(Color.Gray, 1)
+    Dim 鼠線15 As New Pen(Color.Gray, 1.5)
+    Dim 鼠線2 As New Pen(Color.Gray, 2)
+    Dim 鼠線1Dot As New Pen(Color.Gray, 1) With {.DashStyle = Drawing2D.DashStyle.Dash}
+    Dim 鼠線2Dot As New Pen(Color.Gray, 2) With {.DashStyle = Drawing2D.DashStyle.Dash}
+    Dim 鼠線1DDot As New Pen(Color.Gray, 1) With {.DashStyle = Drawing2D.DashStyle.DashDot}
+    Dim 鼠線15DDot As New Pen(Color.Gray, 1.5) With {.DashStyle = Drawing2D.DashStyle.DashDot}
     Dim 金線1 As New Pen(Color.Gold, 1)
     Dim 金線15 As New Pen(Color.Gold, 1.5)
     Dim 金線2 As New Pen(Color.Gold, 2)
