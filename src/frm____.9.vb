@@ -4,7 +4,8 @@ Partial Public Class frm横断計画
     ''' <summary>
     ''' Copies stored settings into the controls. LV基本 needs at least 3 items with subitem index 24,
     ''' and ListView2 at least 20 items, or an index exception stops the load partway. Every field
-    ''' read here is written back at the same position in btn決定_Click, so move both together.
+    ''' read here is written back at the same position in btn決定_Click, or by the handlers of the
+    ''' font and table radio buttons, so move both together.
     ''' </summary>
     Private Sub frm横断計画_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Assigned first, so f横断 refers to this instance even if a later read fails.
@@ -283,7 +284,8 @@ Partial Public Class frm横断計画
     End Sub
 
     ''' <summary>
-    ''' Writes the dialog back into fデータ and closes. Nothing in fデータ changes until this runs.
+    ''' Writes the dialog back into fデータ and closes. Before this runs only the font and table
+    ''' radio buttons and the scales entered with Enter have changed fデータ.
     ''' </summary>
     Private Sub btn決定_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn決定.Click
 
@@ -460,6 +462,65 @@ Partial Public Class frm横断計画
 
     End Sub
 
+    ''' <summary>
+    ''' Enter stores the horizontal scale at once. A non-numeric or zero scale is put back to 100
+    ''' and refused with a message, so nothing is stored.
+    ''' </summary>
+    Private Sub TextBox21_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox21.KeyPress
+        On Error GoTo ErrorHandler
+
+        Dim KeyChar As System.Char = e.KeyChar
+
+        If KeyChar = Chr(13) Then
+            If IsNumeric(Me.TextBox21.Text) = False Then
+                Me.TextBox21.Text = "100"
+                GoTo ErrorHandler
+            End If
+            If Me.TextBox21.Text = "0" Then
+                Me.TextBox21.Text = "100"
+                GoTo ErrorHandler
+            End If
+            fデータ.LV基本.Items(2).SubItems(1).Text = Me.TextBox21.Text
+            Me.TextBox22.Focus()
+        End If
+
+        Exit Sub
+ErrorHandler:
+        MessageBox.Show("入力にミス（数字以外）があります", "HS切削＆オーバーレイ",
+                           System.Windows.Forms.MessageBoxButtons.OK,
+                              System.Windows.Forms.MessageBoxIcon.Error)
+        Me.TextBox21.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' The vertical scale, as TextBox21; invalid input is put back to 50.
+    ''' </summary>
+    Private Sub TextBox22_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox22.KeyPress
+        On Error GoTo ErrorHandler
+
+        Dim KeyChar As System.Char = e.KeyChar
+
+        If KeyChar = Chr(13) Then
+            If IsNumeric(Me.TextBox22.Text) = False Then
+                Me.TextBox22.Text = "50"
+                GoTo ErrorHandler
+            End If
+            If Me.TextBox22.Text = "0" Then
+                Me.TextBox22.Text = "50"
+                GoTo ErrorHandler
+            End If
+            fデータ.LV基本.Items(2).SubItems(2).Text = Me.TextBox22.Text
+            Me.TextBox21.Focus()
+        End If
+
+        Exit Sub
+ErrorHandler:
+        MessageBox.Show("入力にミス（数字以外）があります", "HS切削＆オーバーレイ",
+                           System.Windows.Forms.MessageBoxButtons.OK,
+                              System.Windows.Forms.MessageBoxIcon.Error)
+        Me.TextBox22.Focus()
+    End Sub
+
     Private Sub btn横断標準設定_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn横断標準設定.MouseEnter
 
         btn横断標準設定.BackColor = Color.FromArgb(180, 220, 255)
@@ -474,8 +535,8 @@ Partial Public Class frm横断計画
 
 
     ''' <summary>
-    ''' Restores the standard cross-section colours, line styles and text colours in the controls
-    ''' only.
+    ''' Restores the standard cross-section colours, fonts and text colours in the controls. The
+    ''' font buttons' handlers store the fonts at once; the rest waits for btn決定.
     ''' </summary>
     Private Sub btn横断標準設定_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn横断標準設定.Click
 
@@ -517,6 +578,168 @@ Partial Public Class frm横断計画
         CB横断文字色5.Text = "1"
         CB横断文字色6.Text = "1"
 
+    End Sub
+
+    ''' <summary>
+    ''' The G and M handlers of a group both fire when the pair toggles, and each writes the same
+    ''' code (SubItems 1-6 of row 8) and font name (SubItems 7-12) for the resulting state. Group 2
+    ''' has only the M handler, which covers both states. Unlike the other settings, these are
+    ''' stored at once, not by btn決定.
+    ''' </summary>
+    Private Sub RB横断G1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RB横断G1.CheckedChanged
+        If RB横断G1.Checked = True Then
+            fデータ.ListView2.Items(8).SubItems(1).Text = "1"
+            fデータ.ListView2.Items(8).SubItems(7).Text = "ＭＳ ゴシック"
+        Else
+            fデータ.ListView2.Items(8).SubItems(1).Text = "2"
+            fデータ.ListView2.Items(8).SubItems(7).Text = "ＭＳ 明朝"
+        End If
+    End Sub
+
+    Private Sub RB横断M1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RB横断M1.CheckedChanged
+        If RB横断M1.Checked = True Then
+            fデータ.ListView2.Items(8).SubItems(1).Text = "2"
+            fデータ.ListView2.Items(8).SubItems(7).Text = "ＭＳ 明朝"
+        Else
+            fデータ.ListView2.Items(8).SubItems(1).Text = "1"
+            fデータ.ListView2.Items(8).SubItems(7).Text = "ＭＳ ゴシック"
+        End If
+    End Sub
+
+    Private Sub RB横断M2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RB横断M2.CheckedChanged
+        If RB横断M2.Checked = True Then
+            fデータ.ListView2.Items(8).SubItems(2).Text = "2"
+            fデータ.ListView2.Items(8).SubItems(8).Text = "ＭＳ 明朝"
+        Else
+            fデータ.ListView2.Items(8).SubItems(2).Text = "1"
+            fデータ.ListView2.Items(8).SubItems(8).Text = "ＭＳ ゴシック"
+        End If
+    End Sub
+
+    Private Sub RB横断G3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RB横断G3.CheckedChanged
+        If RB横断G3.Checked = True Then
+            fデータ.ListView2.Items(8).SubItems(3).Text = "1"
+            fデータ.ListView2.Items(8).SubItems(9).Text = "ＭＳ ゴシック"
+        Else
+            fデータ.ListView2.Items(8).SubItems(3).Text = "2"
+            fデータ.ListView2.Items(8).SubItems(9).Text = "ＭＳ 明朝"
+        End If
+    End Sub
+
+    Private Sub RB横断M3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RB横断M3.CheckedChanged
+        If RB横断M3.Checked = True Then
+            fデータ.ListView2.Items(8).SubItems(3).Text = "2"
+            fデータ.ListView2.Items(8).SubItems(9).Text = "ＭＳ 明朝"
+        Else
+            fデータ.ListView2.Items(8).SubItems(3).Text = "1"
+            fデータ.ListView2.Items(8).SubItems(9).Text = "ＭＳ ゴシック"
+        End If
+    End Sub
+
+    Private Sub RB横断G4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RB横断G4.CheckedChanged
+        If RB横断G4.Checked = True Then
+            fデータ.ListView2.Items(8).SubItems(4).Text = "1"
+            fデータ.ListView2.Items(8).SubItems(10).Text = "ＭＳ ゴシック"
+        Else
+            fデータ.ListView2.Items(8).SubItems(4).Text = "2"
+            fデータ.ListView2.Items(8).SubItems(10).Text = "ＭＳ 明朝"
+        End If
+    End Sub
+
+    Private Sub RB横断M4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RB横断M4.CheckedChanged
+        If RB横断M4.Checked = True Then
+            fデータ.ListView2.Items(8).SubItems(4).Text = "2"
+            fデータ.ListView2.Items(8).SubItems(10).Text = "ＭＳ 明朝"
+        Else
+            fデータ.ListView2.Items(8).SubItems(4).Text = "1"
+            fデータ.ListView2.Items(8).SubItems(10).Text = "ＭＳ ゴシック"
+        End If
+    End Sub
+
+    Private Sub RB横断G5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RB横断G5.CheckedChanged
+        If RB横断G5.Checked = True Then
+            fデータ.ListView2.Items(8).SubItems(5).Text = "1"
+            fデータ.ListView2.Items(8).SubItems(11).Text = "ＭＳ ゴシック"
+        Else
+            fデータ.ListView2.Items(8).SubItems(5).Text = "2"
+            fデータ.ListView2.Items(8).SubItems(11).Text = "ＭＳ 明朝"
+        End If
+    End Sub
+
+    Private Sub RB横断M5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RB横断M5.CheckedChanged
+        If RB横断M5.Checked = True Then
+            fデータ.ListView2.Items(8).SubItems(5).Text = "2"
+            fデータ.ListView2.Items(8).SubItems(11).Text = "ＭＳ 明朝"
+        Else
+            fデータ.ListView2.Items(8).SubItems(5).Text = "1"
+            fデータ.ListView2.Items(8).SubItems(11).Text = "ＭＳ ゴシック"
+        End If
+    End Sub
+
+    Private Sub RB横断G6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RB横断G6.CheckedChanged
+        If RB横断G6.Checked = True Then
+            fデータ.ListView2.Items(8).SubItems(6).Text = "1"
+            fデータ.ListView2.Items(8).SubItems(12).Text = "ＭＳ ゴシック"
+        Else
+            fデータ.ListView2.Items(8).SubItems(6).Text = "2"
+            fデータ.ListView2.Items(8).SubItems(12).Text = "ＭＳ 明朝"
+        End If
+    End Sub
+
+    Private Sub RB横断M6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RB横断M6.CheckedChanged
+        If RB横断M6.Checked = True Then
+            fデータ.ListView2.Items(8).SubItems(6).Text = "2"
+            fデータ.ListView2.Items(8).SubItems(12).Text = "ＭＳ 明朝"
+        Else
+            fデータ.ListView2.Items(8).SubItems(6).Text = "1"
+            fデータ.ListView2.Items(8).SubItems(12).Text = "ＭＳ ゴシック"
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Checking a group's button fires that group's handler, which stores its code and font name.
+    ''' A group already on that font already holds them, since Load checked it.
+    ''' </summary>
+    Private Sub RB横断G一括_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RB横断G一括.CheckedChanged
+        If RB横断G一括.Checked = True Then
+            RB横断G1.Checked = True
+            RB横断G2.Checked = True
+            RB横断G3.Checked = True
+            RB横断G4.Checked = True
+            RB横断G5.Checked = True
+            RB横断G6.Checked = True
+        End If
+    End Sub
+
+    Private Sub RB横断M一括_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RB横断M一括.CheckedChanged
+        If RB横断M一括.Checked = True Then
+            RB横断M1.Checked = True
+            RB横断M2.Checked = True
+            RB横断M3.Checked = True
+            RB横断M4.Checked = True
+            RB横断M5.Checked = True
+            RB横断M6.Checked = True
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Copies the chosen colour into the group's boxes; btn決定 stores them.
+    ''' </summary>
+    Private Sub CB横断文字色一括_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CB横断文字色一括.SelectedIndexChanged
+        CB横断文字色1.Text = CB横断文字色一括.Text
+        CB横断文字色2.Text = CB横断文字色一括.Text
+        CB横断文字色3.Text = CB横断文字色一括.Text
+        CB横断文字色4.Text = CB横断文字色一括.Text
+        CB横断文字色5.Text = CB横断文字色一括.Text
+        CB横断文字色6.Text = CB横断文字色一括.Text
+    End Sub
+
+    Private Sub CB横断線色一括_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CB横断線色一括.SelectedIndexChanged
+        CB横断線色1.Text = CB横断線色一括.Text
+        CB横断線色2.Text = CB横断線色一括.Text
+        CB横断線色3.Text = CB横断線色一括.Text
+        CB横断線色4.Text = CB横断線色一括.Text
+        CB横断線色5.Text = CB横断線色一括.Text
     End Sub
 
     Private Sub btnＨＯ横断標準設定_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnＨＯ横断標準設定.MouseEnter
@@ -621,8 +844,8 @@ Partial Public Class frm横断計画
     End Sub
 
     ''' <summary>
-    ''' Closes without writing back. fデータ is written only in btn決定_Click, so edits made here are
-    ''' lost.
+    ''' Closes without writing back, so edits made here are lost, except the font and table radio
+    ''' buttons and the scales entered with Enter, which their handlers stored at once.
     ''' </summary>
     Private Sub btn閉じる_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn閉じる.Click
 
@@ -771,6 +994,121 @@ Partial Public Class frm横断計画
             GroupBox31.Visible = False
             GroupBox32.Visible = False
             GroupBox33.Visible = False
+        End If
+
+    End Sub
+
+    Private Sub CheckBox6_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox6.MouseLeave
+
+        CheckBox6.BackColor = Color.FromArgb(192, 192, 255)
+
+    End Sub
+
+    '計画高線
+    Private Sub CheckBox7_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox7.MouseEnter
+
+        CheckBox7.BackColor = Color.FromArgb(180, 220, 255)
+
+    End Sub
+
+    Private Sub CheckBox7_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox7.CheckedChanged
+
+        If CheckBox7.Checked = True Then
+            GroupBox50.Visible = True
+        Else
+            GroupBox50.Visible = False
+        End If
+
+    End Sub
+
+    'Ｃ幅優先: this pair stores the table's centre display in LV基本(2)(20), and the 構造計優先 pair
+    ' below the totals display in LV基本(2)(21), as soon as the pair toggles: "1" for the ...11
+    ' button, "2" for the other.
+    Private Sub RButtonC11_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles RButtonC11.MouseEnter
+
+        RButtonC11.BackColor = Color.FromArgb(180, 220, 255)
+
+    End Sub
+
+    Private Sub RButtonC11_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles RButtonC11.MouseLeave
+
+        RButtonC11.BackColor = Color.FromArgb(128, 255, 128)
+
+    End Sub
+
+    Private Sub RButtonC11_CheckedChanged(sender As Object, e As EventArgs) Handles RButtonC11.CheckedChanged
+
+        If RButtonC11.Checked = True Then
+            fデータ.LV基本.Items(2).SubItems(20).Text = "1"
+        Else
+            fデータ.LV基本.Items(2).SubItems(20).Text = "2"
+        End If
+
+    End Sub
+
+    Private Sub RButtonC1_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles RButtonC1.MouseEnter
+
+        RButtonC1.BackColor = Color.FromArgb(180, 220, 255)
+
+    End Sub
+
+    Private Sub RButtonC1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles RButtonC1.MouseLeave
+
+        RButtonC1.BackColor = Color.FromArgb(128, 255, 128)
+
+    End Sub
+
+    Private Sub RButtonC1_CheckedChanged(sender As Object, e As EventArgs) Handles RButtonC1.CheckedChanged
+
+        If RButtonC1.Checked = True Then
+            fデータ.LV基本.Items(2).SubItems(20).Text = "2"
+        Else
+            fデータ.LV基本.Items(2).SubItems(20).Text = "1"
+        End If
+
+    End Sub
+
+    '構造計優先
+    Private Sub RButton計11_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles RButton計11.MouseEnter
+
+        RButton計11.BackColor = Color.FromArgb(180, 220, 255)
+
+    End Sub
+
+    Private Sub RButton計11_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles RButton計11.MouseLeave
+
+        RButton計11.BackColor = Color.FromArgb(128, 255, 128)
+
+    End Sub
+
+    Private Sub RButton計11_CheckedChanged(sender As Object, e As EventArgs) Handles RButton計11.CheckedChanged
+
+        If RButton計11.Checked = True Then
+            fデータ.LV基本.Items(2).SubItems(21).Text = "1"
+        Else
+            fデータ.LV基本.Items(2).SubItems(21).Text = "2"
+        End If
+
+    End Sub
+
+    Private Sub RButton計1_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles RButton計1.MouseEnter
+
+        RButton計1.BackColor = Color.FromArgb(180, 220, 255)
+
+    End Sub
+
+    Private Sub RButton計1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles RButton計1.MouseLeave
+
+        RButton計1.BackColor = Color.FromArgb(128, 255, 128)
+
+    End Sub
+
+    Private Sub RButton計1_CheckedChanged(sender As Object, e As EventArgs) Handles RButton計1.CheckedChanged
+
+        If RButton計1.Checked = True Then
+            fデータ.LV基本.Items(2).SubItems(21).Text = "2"
+        Else
+            fデータ.LV基本.Items(2).SubItems(21).Text = "1"
         End If
 
     End Sub
