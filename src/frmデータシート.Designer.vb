@@ -37,7 +37,7 @@ Partial Class frmデータシート
         Dim ListViewItem10 As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem(New String() {"設定5", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", ""})
         Dim ListViewItem11 As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem(New String() {"設定6", "1A", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", ""})
         Dim ListViewItem12 As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem(New String() {"設定7", "1", "1", "6", "5", "1", "", "", "", "", "", "", "", "", "", "", "", "", ""})
-        Dim ListViewItem13 As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem(New String() {"設定8", "2", "1", "2", "1", "2", "1", "", "", "", "", "", "", "1", "1", "1", "1", "1", "1"})
+        Dim ListViewItem13 As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem(New String() {"設定8", "2", "1", "2", "1", "2", "1", "ＭＳ 明朝", "ＭＳ ゴシック", "ＭＳ 明朝", "ＭＳ ゴシック", "ＭＳ 明朝", "ＭＳ ゴシック", "1", "1", "1", "1", "1", "1"})
         Dim ListViewItem14 As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem(New String() {"設定9", "1", "5", "7", "5", "1", "1", "7", "5", "", "", "", "", "", "", "", "", "", ""})
         Dim ListViewItem15 As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem(New String() {"設定10", "2", "1", "1", "2", "1", "ＭＳ 明朝", "ＭＳ ゴシック", "ＭＳ ゴシック", "ＭＳ 明朝", "ＭＳ ゴシック", "1", "1", "1", "1", "1", "", "", ""})
         Dim ListViewItem16 As System.Windows.Forms.ListViewItem = New System.Windows.Forms.ListViewItem(New String() {"設定11", "1", "1", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", ""})

@@ -12,7 +12,7 @@ Public Class データシートTests
             Dim 窓 = モーダル(Sub() m.PerformClick())
             結果.Add(m.Text & ">" & fデータ.LV基本.Items(1).SubItems(6).Text & ">" & 窓.Count & ">" & String.Join("|", 窓.Select(Function(s) Split(s, ":")(0))))
         Next
-        Assert.Equal({"データ入力>横断図>1>",
+        Assert.Equal({"データ入力>横断図>1>データ入力",
                       "横断図表示>横断図>1>HS切削＆オーバーレイ",
                       "縦断図表示>縦断図>0>",
                       "体積計算書>体積計算書>0>",
@@ -20,7 +20,7 @@ Public Class データシートTests
                       "横断作図設定>横断図>1>横断作図設定",
                       "縦断作図設定>縦断図>1>縦断作図設定",
                       "縦断計画高（センター・路肩）>勾配計画>1>縦断計画高（センター・路肩）",
-                      "横断中間点計画高>横断図>2>HS切削＆オーバーレイ|",
+                      "横断中間点計画高>横断図>2>HS切削＆オーバーレイ|横断中間点計画高",
                       "バーチカル>縦断図>1>frmバーチカル"}, 結果)
         f.Close()
     End Sub
@@ -139,7 +139,7 @@ Public Class データシートTests
 
     ' A mouse button pressed on a panel.
     Private Sub 押す(ByVal p As Panel, ByVal b As MouseButtons)
-        GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(p, {New MouseEventArgs(b, 1, 10, 10, 0)})
+        発生(p, "OnMouseDown", New MouseEventArgs(b, 1, 10, 10, 0))
     End Sub
 
     ' Every cell of a list, row by row; numbers by value, since the dialogs write 4 as "4.0".

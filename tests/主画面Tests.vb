@@ -136,7 +136,7 @@ Public Class 主画面Tests
 
     ' The Enter key in a text box, which the page number and DL boxes wait for.
     Private Sub Enter(ByVal 欄 As Control)
-        GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(欄, {New KeyPressEventArgs(Chr(13))})
+        発生(欄, "OnKeyPress", New KeyPressEventArgs(Chr(13)))
     End Sub
 
 End Class

@@ -54,7 +54,7 @@ Public Class 横断計画Tests
         ' The message box opens inside the dialog's handler, so a nested モーダル answers it.
         Dim f = 横断計画(Sub(g)
                          g.TextBox21.Text = "abc"
-                         通知 = モーダル(Sub() GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g.TextBox21, {New KeyPressEventArgs(Chr(13))}))
+                         通知 = モーダル(Sub() 発生(g.TextBox21, "OnKeyPress", New KeyPressEventArgs(Chr(13))))
                      End Sub)
         Assert.Equal({"HS切削＆オーバーレイ:入力にミス（数字以外）があります"}, 通知)
         Assert.Equal("200", fデータ.LV基本.Items(2).SubItems(1).Text)

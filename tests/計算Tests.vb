@@ -40,7 +40,7 @@ Public Class 計算Tests
                   v.LVﾊﾞｰﾁｶﾙ.Items(0).Selected = True
                   発生(v.LVﾊﾞｰﾁｶﾙ, "OnClick", EventArgs.Empty)
                   v.TextBox1.Text = "40"
-                  発生(v.TextBox1, "OnKeyPress", New KeyPressEventArgs(Chr(13)))
+                  モーダル(Sub() 発生(v.TextBox1, "OnKeyPress", New KeyPressEventArgs(Chr(13))))
               End Sub)
         Assert.Equal("4000", fデータ.ListView1.Items(2).SubItems(204).Text)
         f.Close()

@@ -15,7 +15,8 @@ Module 起動
 
     ''' <summary>
     ''' Runs 開く, and hands every modal window (dialog or message box) that opens meanwhile to
-    ''' 操作 before closing it. Returns the captions and texts of the windows handled, in order.
+    ''' 操作 before closing it; a window that 操作 itself opens needs a モーダル of its own.
+    ''' Returns the captions and texts of the windows handled, in order.
     ''' </summary>
     Function モーダル(ByVal 開く As Action, Optional ByVal 操作 As Action(Of Form) = Nothing) As List(Of String)
         Dim 記録 As New List(Of String)
@@ -25,11 +26,8 @@ Module 起動
                                    If f.Modal AndAlso f.Visible AndAlso f.Tag IsNot "済" Then
                                        f.Tag = "済"
                                        記録.Add(f.Text & ":" & 本文(f))
-                                       ' Run outside the tick, so that a window it opens is answered too.
-                                       f.BeginInvoke(Sub()
-                                                         If 操作 IsNot Nothing Then 操作(f)
-                                                         f.Close()
-                                                     End Sub)
+                                       If 操作 IsNot Nothing Then 操作(f)
+                                       f.Close()
                                        Exit For
                                    End If
                                Next
