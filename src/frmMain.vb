@@ -58,6 +58,7 @@ Public Class frmMain
     ''' <summary>
     ''' Moves the page of the view named in LV基本(1)(6) to 1, page - 1, page + 1, the last page
     ''' or the typed number, kept within 1..TB2L図面数, then shows it in TB2番号 and repaints.
+    ''' The profile's sheet code goes to ListView2(6)(1) too, which Panel4's label shows.
     ''' </summary>
     Private Sub ページ移動(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TB2最前へ.Click, TB2前へ.Click, TB2次へ.Click, TB2最終へ.Click
         Dim 頁 As Integer = Val(TB2番号.Text)
@@ -77,6 +78,7 @@ Public Class frmMain
             Case "縦断図"
                 fデータ.LV基本.Items(3).SubItems(7).Text = CStr(頁)
                 fデータ.LV基本.Items(3).SubItems(1).Text = CStr(頁) & Chr(64 + 頁)
+                fデータ.ListView2.Items(6).SubItems(1).Text = fデータ.LV基本.Items(3).SubItems(1).Text
             Case "横断図"
                 fデータ.LV基本.Items(2).SubItems(8).Text = CStr(頁)
         End Select

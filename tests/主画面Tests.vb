@@ -101,8 +101,10 @@ Public Class 主画面Tests
         f.TB2次へ.PerformClick()
         Assert.Equal("2", fデータ.LV基本.Items(3).SubItems(7).Text)
         Assert.Equal("2B", fデータ.LV基本.Items(3).SubItems(1).Text)
+        Assert.Equal("2B", fデータ.ListView2.Items(6).SubItems(1).Text)
         f.TB2最前へ.PerformClick()
         Assert.Equal("1A", fデータ.LV基本.Items(3).SubItems(1).Text)
+        Assert.Equal("1A", fデータ.ListView2.Items(6).SubItems(1).Text)
         f.Close()
     End Sub
 
