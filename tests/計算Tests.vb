@@ -63,4 +63,29 @@ Public Class 計算Tests
         f.Close()
     End Sub
 
+    ' The sample's centre plan, entered anew: 10.050 at 0 m and 10.290 at 60 m (40 m cleared)
+    ' put 10.130 at 20 m, on both centres. Milling with 50 mm then gives the left depths 80, 68,
+    ' 65 over 1.5 m strips: 0.111 + 0.099.
+    <Fact>
+    Sub 再計算で起点終点の計画高の間を直線で埋める()
+        Dim f = 主画面()
+        測点を入れる(5)
+        Dim 記録 As New List(Of String)
+        モーダル(Sub() f.TB1計画高.PerformClick(),
+              Sub(d)
+                  Dim k As frm勾配計画 = d
+                  For Each 入力 In {"0:10.050", "2:0", "3:10.290", "4:10.150"}
+                      k.ListView1.Items(CInt(Split(入力, ":")(0))).Selected = True
+                      発生(k.ListView1, "OnClick", EventArgs.Empty)
+                      k.TextBox1.Text = Split(入力, ":")(1)
+                      発生(k.TextBox1, "OnKeyPress", New KeyPressEventArgs(Chr(13)))
+                  Next
+                  記録.AddRange(モーダル(Sub() k.btn再計算.PerformClick()))
+              End Sub)
+        Assert.Equal({"ＨＳ切削＆オーバーレイ:センターの入力データを【確定】しました。"}, 記録)
+        Assert.Equal({"10.130", "10.130", "10.210"}, {fデータ.ListView1.Items(1).SubItems(149).Text, fデータ.ListView1.Items(1).SubItems(150).Text, fデータ.ListView1.Items(2).SubItems(149).Text})
+        Assert.Equal({"0.210", "0.213"}, {fデータ.ListView1.Items(1).SubItems(159).Text, fデータ.ListView1.Items(1).SubItems(160).Text})
+        f.Close()
+    End Sub
+
 End Class
