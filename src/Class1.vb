@@ -1,5 +1,5 @@
 Public Class Class1
-    Private HocClass As New Class1
+    Private HocClass As Class1
 
     ''' <summary>
     ''' WithEvents lets Handles clauses receive events from whichever object is assigned.
