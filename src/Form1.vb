@@ -23,6 +23,9 @@ Partial Public Class frmデータシート
             fMain.TB2番号.Visible = True
             fMain.TB2L図面数.Visible = True
             fMain.TB2L図面数1.Visible = True
+            fMain.TB2番号.Enabled = True
+            fMain.TB2L図面数.Enabled = True
+            fMain.TB2L図面数1.Enabled = True
             ' A page holds 30 intervals, so n rows fill Ceiling((n - 1) / 30) pages: 61 rows give
             ' 2 pages. CInt throws if the row count text is not numeric.
             fMain.TB2L図面数.Text = Math.Ceiling((CInt(fデータ.LV基本.Items(1).SubItems(1).Text) - 1) / 30)
@@ -75,6 +78,9 @@ Partial Public Class frmデータシート
             fMain.TB2番号.Visible = True
             fMain.TB2L図面数.Visible = True
             fMain.TB2L図面数1.Visible = True
+            fMain.TB2番号.Enabled = True
+            fMain.TB2L図面数.Enabled = True
+            fMain.TB2L図面数1.Enabled = True
             fMain.TB2L図面数.Text = Math.Ceiling((CInt(fデータ.LV基本.Items(1).SubItems(1).Text) - 1) / 30)
             fMain.TB2番号.Text = "1"
             fデータ.LV基本.Items(1).SubItems(17).Text = "1"

@@ -20,6 +20,9 @@ Partial Public Class frmデータシート
         fMain.TB2番号.Visible = True
         fMain.TB2L図面数.Visible = True
         fMain.TB2L図面数1.Visible = True
+        fMain.TB2番号.Enabled = True
+        fMain.TB2L図面数.Enabled = True
+        fMain.TB2L図面数1.Enabled = True
 
         fMain.TB2L図面数.Text = fデータ.LV基本.Items(3).SubItems(6).Text
         fMain.TB2番号.Text = fデータ.LV基本.Items(3).SubItems(7).Text
@@ -75,6 +78,7 @@ Partial Public Class frmデータシート
         ' The dialog is modal, so the toolbar and panels are set before it opens and stay as set
         ' while it is up.
         f.ShowDialog()
+        f.Dispose()
     End Sub
 
     Private Sub Cmenu勾配_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmenu勾配.Click
@@ -119,6 +123,7 @@ Partial Public Class frmデータシート
 
         fデータ.LV基本.Items(1).SubItems(6).Text = "勾配計画"
         f.ShowDialog()
+        f.Dispose()
     End Sub
 
     Private Sub CMenu横断計画_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CMenu横断計画.Click
@@ -129,11 +134,15 @@ Partial Public Class frmデータシート
         If fデータ.ListView1.Items(0).SubItems(163).Text = "" Then
             MessageBox.Show("縦断の計画高が設定されていません。" & vbCr & vbCr & "先に縦断の計画高を設定してください。", _
                    "HS切削＆オーバーレイ", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+            f.Dispose()
             Exit Sub
         End If
         fMain.TB2番号.Visible = True
         fMain.TB2L図面数.Visible = True
         fMain.TB2L図面数1.Visible = True
+        fMain.TB2番号.Enabled = True
+        fMain.TB2L図面数.Enabled = True
+        fMain.TB2L図面数1.Enabled = True
 
         fMain.TB2L図面数.Text = fデータ.LV基本.Items(2).SubItems(7).Text
         ' Always starts at sheet 1, while the profile view restores its sheet from column 7 of row
@@ -164,6 +173,7 @@ Partial Public Class frmデータシート
 
         fデータ.LV基本.Items(1).SubItems(6).Text = "横断図"
         f.ShowDialog()
+        f.Dispose()
     End Sub
 
     Private Sub CMenuﾊﾞｰﾁｶﾙ_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CMenuﾊﾞｰﾁｶﾙ.Click
@@ -172,6 +182,7 @@ Partial Public Class frmデータシート
         If fデータ.ListView1.Items(0).SubItems(163).Text = "" Then
             MessageBox.Show("縦断の計画高が設定されていません。" & vbCr & vbCr & "先に縦断の計画高を設定してください。", _
                   "HS切削＆オーバーレイ", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+            f.Dispose()
             Exit Sub
         End If
 
@@ -180,6 +191,7 @@ Partial Public Class frmデータシート
         If fデータ.LV基本.Items(3).SubItems(10).Text = "1" Or fデータ.LV基本.Items(3).SubItems(10).Text = "3" Then
             MessageBox.Show("路肩に縦断曲線（バーチカルカーブ）は設置出来ません。", _
                   "HS切削＆オーバーレイ", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
+            f.Dispose()
             Exit Sub
         End If
         ' When the view is already 縦断図 the setup is skipped and the dialog opens on the current
@@ -196,6 +208,9 @@ Partial Public Class frmデータシート
             fMain.TB2番号.Visible = True
             fMain.TB2L図面数.Visible = True
             fMain.TB2L図面数1.Visible = True
+            fMain.TB2番号.Enabled = True
+            fMain.TB2L図面数.Enabled = True
+            fMain.TB2L図面数1.Enabled = True
 
             fMain.TB2L図面数.Text = fデータ.LV基本.Items(3).SubItems(6).Text
             fMain.TB2番号.Text = fデータ.LV基本.Items(3).SubItems(7).Text
@@ -245,5 +260,6 @@ Partial Public Class frmデータシート
         End If
 
         f.ShowDialog()
+        f.Dispose()
     End Sub
 End Class

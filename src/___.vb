@@ -138,6 +138,9 @@ Partial Public Class frmデータシート
         Module1.fMain.TB2番号.Visible = True
         Module1.fMain.TB2L図面数.Visible = True
         Module1.fMain.TB2L図面数1.Visible = True
+        Module1.fMain.TB2番号.Enabled = True
+        Module1.fMain.TB2L図面数.Enabled = True
+        Module1.fMain.TB2L図面数1.Enabled = True
         ' The drawing count and drawing number on the toolbar are copied from the list row here.
         ' They do not update if the row changes later.
         Module1.fMain.TB2L図面数.Text = Module1.fデータ.LV基本.Items(2).SubItems(7).Text

@@ -42,15 +42,18 @@ Public Class frmMain
     Private Sub TB1ページ設定_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TB1ページ設定.Click
         Dim f印刷倍率 As New frm印刷倍率
         f印刷倍率.ShowDialog()
+        f印刷倍率.Dispose()
     End Sub
 
     Private Sub Menuサポート_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menuサポート.Click
         Dim fサポート As New frmサポート
         fサポート.ShowDialog()
+        fサポート.Dispose()
     End Sub
     Private Sub Menu購入手続_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Menu購入手続.Click
         Dim f購入手続 As New frm購入手続
         f購入手続.ShowDialog()
+        f購入手続.Dispose()
     End Sub
 
 #Region "ページ移動"

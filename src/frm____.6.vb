@@ -23,6 +23,9 @@ Partial Public Class frm勾配計画
         fMain.TB2番号.Visible = True                 ' (2) ページ番号ボックス
         fMain.TB2L図面数.Visible = True               ' (2) 総ページ数ボックス
         fMain.TB2L図面数1.Visible = True   '(2)総ページ数ラベル
+        fMain.TB2番号.Enabled = True
+        fMain.TB2L図面数.Enabled = True
+        fMain.TB2L図面数1.Enabled = True
         ' The page counters are copied as text from Items(2), columns 7 and 8, with no conversion
         ' or range check.
         fMain.TB2L図面数.Text = fデータ.LV基本.Items(2).SubItems(7).Text          ' (2) 総ページ数ボックス

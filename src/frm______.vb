@@ -31,6 +31,9 @@ Partial Public Class frmデータシート
             fMain.TB2番号.Visible = True
             fMain.TB2L図面数.Visible = True
             fMain.TB2L図面数1.Visible = True
+            fMain.TB2番号.Enabled = True
+            fMain.TB2L図面数.Enabled = True
+            fMain.TB2L図面数1.Enabled = True
             ' The cross-section page count and current number come from row 2, columns 7 and 8.
             ' The longitudinal view reads row 3, columns 6 and 7, so each view keeps its own
             ' position.
@@ -366,6 +369,9 @@ Partial Public Class frmデータシート
             fMain.TB2番号.Visible = True
             fMain.TB2L図面数.Visible = True
             fMain.TB2L図面数1.Visible = True
+            fMain.TB2番号.Enabled = True
+            fMain.TB2L図面数.Enabled = True
+            fMain.TB2L図面数1.Enabled = True
             ' Longitudinal page count and number come from row 3, separate from the cross-section
             ' counter in row 2.
             fMain.TB2L図面数.Text = fデータ.LV基本.Items(3).SubItems(6).Text
