@@ -234,10 +234,11 @@ Public Class frmバーチカル
                 MessageBox.Show("バーチカル長が区間距離を超えています。" & vbCr & vbCr _
                                 & "この箇所でのバーチカル長は" & CDbl(縦距) * 2 & "ｍです。" & vbCr, "HS切削＆オーバーレイ",
                                      MessageBoxButtons.OK, MessageBoxIcon.Error)
-                ' After a rejection the stored length is put back and execution carries on past
-                ' this If. The grid update below then runs again with that earlier length.
+                ' After a rejection the stored length is put back and the handler returns
+                ' without updating the grid.
                 TextBox1.Text = LVﾊﾞｰﾁｶﾙ.SelectedItems(0).SubItems(8).Text
                 LVﾊﾞｰﾁｶﾙ.SelectedItems(0).SubItems(8).Text = TextBox1.Text
+                Exit Sub
             Else
                 '
                 If TextBox1.Text = "" Or TextBox1.Text = "0" Then
