@@ -22,7 +22,7 @@ Partial Public Class frm縦断計画
         s変局点 = fデータ.LV基本.Items(1).SubItems(1).Text
         s拡大 = fデータ.LV基本.Items(3).SubItems(8).Text
         ' A scale of 500 in LV基本 row 3 column 8 gives a factor of 1, and 1000 doubles every band
-        ' width. TextBox26 turns away "0" because a zero factor puts the first point on 1A and
+        ' width. TextBox26 turns away 0 or less because a zero factor puts the first point on 1A and
         ' every later point on 20T.
         S2拡大 = s拡大 / 500
         Dim i2 As Integer
@@ -579,7 +579,7 @@ ErrorHandler:
                 Me.TextBox26.Text = "500"
                 GoTo ErrorHandler
             End If
-            If Me.TextBox26.Text = "0" Then
+            If CDbl(Me.TextBox26.Text) <= 0 Then
                 Me.TextBox26.Text = "500"
                 GoTo ErrorHandler
             End If
@@ -609,7 +609,7 @@ ErrorHandler:
                 Me.TextBox27.Text = "100"
                 GoTo ErrorHandler
             End If
-            If Me.TextBox27.Text = "0" Then
+            If CDbl(Me.TextBox27.Text) <= 0 Then
                 Me.TextBox27.Text = "100"
                 GoTo ErrorHandler
             End If
