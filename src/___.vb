@@ -125,6 +125,7 @@ Partial Public Class frmデータシート
         Module1.fデータ.LV基本.Items(1).SubItems(6).Text = "横断図"
         ' ShowDialog blocks until the data-entry window is closed.
         fデータ入力.ShowDialog()
+        fデータ入力.Dispose()
     End Sub
 
     Private Sub Cmnu横断計画_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmnu横断計画.Click
@@ -455,6 +456,7 @@ Partial Public Class frmデータシート
         ' The dialog is modal, so all the toolbar and menu state above is set before the plan
         ' window can read it.
         f横断計画.ShowDialog()
+        f横断計画.Dispose()
 
     End Sub
 
