@@ -357,7 +357,7 @@ Partial Public Class frmデータシート
                         単距離s = CSng(単距離)
                         単距離 = Format(CSng(単距離s), "0.000")
 
-                        If fデータ.ListView1.Items(i).SubItems(4).Text = 0 Then
+                        If fデータ.ListView1.Items(i).SubItems(4).Text = "0" Then
                             NO = sokuten
                         Else
                             NO = sokuten + sokuten2
@@ -1687,6 +1687,9 @@ Partial Public Class frmデータシート
 
         ' Undoes the scale set at the start, so any later drawing on this Graphics is unscaled.
         e.Graphics.ResetTransform()
+
+        鼠線.Dispose()
+        SF.Dispose()
 
     End Sub
 

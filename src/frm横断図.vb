@@ -209,6 +209,7 @@ Partial Public Class frmデータシート
             End If
         Next
 
+        中央.Dispose()
     End Sub
 
 End Class
