@@ -23,9 +23,9 @@ Partial Public Class frm勾配計画
 
             ' CLL and CLR come from the data table as it stood before this click. The RBkoubai3/4
             ' branches below use these values, not the heights this click writes back later. CDbl
-            ' throws on an empty column 149, 150, 205 or 213.
-            Dim CLL As Double = CDbl(fデータ.ListView1.Items(Me.i).SubItems(149).Text) + CDbl(追加幅L)
-            Dim CLR As Double = CDbl(fデータ.ListView1.Items(Me.i).SubItems(150).Text) + CDbl(追加幅R)
+            ' throws on an empty column 205 or 213; an empty column 149 or 150 counts as 0 here.
+            Dim CLL As Double = If(fデータ.ListView1.Items(Me.i).SubItems(149).Text = "", 0.0, CDbl(fデータ.ListView1.Items(Me.i).SubItems(149).Text)) + CDbl(追加幅L)
+            Dim CLR As Double = If(fデータ.ListView1.Items(Me.i).SubItems(150).Text = "", 0.0, CDbl(fデータ.ListView1.Items(Me.i).SubItems(150).Text)) + CDbl(追加幅R)
 
             '計画高が勾配組込の高さの場合
             If RBkoubai1.Checked = True Then
@@ -508,8 +508,8 @@ Partial Public Class frm勾配計画
             fデータ.ListView1.Items(Me.i).SubItems(166 + keisoi1).Text = fデータ.ListView1.Items(Me.i).SubItems(148).Text
 
             fデータ.ListView1.Items(Me.i).SubItems(167).Text = CLL '測点高
-            fデータ.ListView1.Items(Me.i).SubItems(185).Text = CLR
             fデータ.ListView1.Items(Me.i).SubItems(184 + keisoi2).Text = fデータ.ListView1.Items(Me.i).SubItems(151).Text
+            fデータ.ListView1.Items(Me.i).SubItems(185).Text = CLR
 
         Next
 
