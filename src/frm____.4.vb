@@ -331,11 +331,14 @@ Partial Public Class frm勾配計画
                 ' Ln selects the existing-height column. For example Ln = 1 reads column 6 and Ln
                 ' = 3 reads column 8.
                 jiban = fデータ.ListView1.Items(i).SubItems(6 + (Ln - 1)).Text
-                勾配 = CStr(Math.Round(((CSng(fデータ.ListView1.Items(i).SubItems(149).Text) - CSng(keikaku)) / CSng(fデータ.ListView1.Items(i).SubItems(93).Text)) * 100, 1))
-                ' Column 4 is tested before it is overwritten with jiban further down. This check
-                ' therefore sees the existing height shown before this pass, from the previous
-                ' reference line, not the one just read.
-                If Me.ListView1.Items(i).SubItems(4).Text = "0" Then
+                If keikaku = "" Then
+                    勾配 = 0
+                Else
+                    勾配 = CStr(Math.Round(((CSng(fデータ.ListView1.Items(i).SubItems(149).Text) - CSng(keikaku)) / CSng(fデータ.ListView1.Items(i).SubItems(93).Text)) * 100, 1))
+                End If
+                ' The existing height just read into jiban is tested, together with the planned
+                ' height, before the difference is computed.
+                If keikaku = "" Or jiban = "" Or jiban = "0" Then
                     Me.ListView1.Items(i).SubItems(5).Text = "0"
                 Else
                     ' The difference is scaled by 1000 and rounded to a whole number. For example
