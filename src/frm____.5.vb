@@ -30,9 +30,13 @@ Partial Public Class frm勾配計画
                 ' Gradient in percent to one decimal. With column 150 at 10.30, keikaku at 10.00
                 ' and column 111 at 6.0, it is 0.30 / 6.0 * 100 = 5.0.
                 jiban = fデータ.ListView1.Items(i).SubItems(24 + (Rn - 1)).Text
-                勾配 = CStr(Math.Round((CSng(fデータ.ListView1.Items(i).SubItems(150).Text) - CSng(keikaku)) / CSng(fデータ.ListView1.Items(i).SubItems(111).Text) * 100, 1))
+                If keikaku = "" Then
+                    勾配 = 0
+                Else
+                    勾配 = CStr(Math.Round((CSng(fデータ.ListView1.Items(i).SubItems(150).Text) - CSng(keikaku)) / CSng(fデータ.ListView1.Items(i).SubItems(111).Text) * 100, 1))
+                End If
 
-                If ListView1.Items(i).SubItems(4).Text = "0" Then
+                If keikaku = "" Or jiban = "" Or jiban = "0" Then
                     ListView1.Items.Item(i).SubItems(5).Text = "0"
                 Else
                     ' Planned minus ground, times 1000, rounded to a whole number. For example,
@@ -178,6 +182,8 @@ Partial Public Class frm勾配計画
                     勾配高1 = fデータ.ListView1.Items(i).SubItems(165).Text
                 End If
 
+                ListView1.Items(i).SubItems(6).Text = 勾配高1
+                ListView1.Items(i).SubItems(7).Text = ""
 
                 If ListView1.Items(i).SubItems(6).Text = "" Then
 
@@ -194,9 +200,6 @@ Partial Public Class frm勾配計画
                         ListView1.Items(i).SubItems(1).Text = "∧"
                     End If
                 End If
-
-                ListView1.Items(i).SubItems(6).Text = 勾配高1
-                ListView1.Items(i).SubItems(7).Text = ""
 
             Next
 
