@@ -408,25 +408,23 @@ Partial Public Class frmデータシート
             Module1.fMain.TB2数量表上下移動.ForeColor = Color.Black
             Module1.fMain.数量表移動０.Checked = True
         ElseIf (Module1.fデータ.LV基本.Items(1).SubItems(7).Text = "-1") Then
-            ' The label text for negative steps still ends in 上移動, even though these are the
-            ' downward items.
-            Module1.fMain.TB2数量表上下移動.Text = "断面表移動" & vbCrLf & "（▼１上移動）"
+            Module1.fMain.TB2数量表上下移動.Text = "断面表移動" & vbCrLf & "（▼１下移動）"
             Module1.fMain.TB2数量表上下移動.ForeColor = Color.Maroon
             Module1.fMain.数量表下１.Checked = True
         ElseIf (Module1.fデータ.LV基本.Items(1).SubItems(7).Text = "-2") Then
-            Module1.fMain.TB2数量表上下移動.Text = "断面表移動" & vbCrLf & "（▼２上移動）"
+            Module1.fMain.TB2数量表上下移動.Text = "断面表移動" & vbCrLf & "（▼２下移動）"
             Module1.fMain.TB2数量表上下移動.ForeColor = Color.DarkGreen
             Module1.fMain.数量表下２.Checked = True
         ElseIf (Module1.fデータ.LV基本.Items(1).SubItems(7).Text = "-3") Then
-            Module1.fMain.TB2数量表上下移動.Text = "断面表移動" & vbCrLf & "（▼３上移動）"
+            Module1.fMain.TB2数量表上下移動.Text = "断面表移動" & vbCrLf & "（▼３下移動）"
             Module1.fMain.TB2数量表上下移動.ForeColor = Color.Teal
             Module1.fMain.数量表下３.Checked = True
         ElseIf (Module1.fデータ.LV基本.Items(1).SubItems(7).Text = "-4") Then
-            Module1.fMain.TB2数量表上下移動.Text = "断面表移動" & vbCrLf & "（▼４上移動）"
+            Module1.fMain.TB2数量表上下移動.Text = "断面表移動" & vbCrLf & "（▼４下移動）"
             Module1.fMain.TB2数量表上下移動.ForeColor = Color.DodgerBlue
             Module1.fMain.数量表下４.Checked = True
         ElseIf (Module1.fデータ.LV基本.Items(1).SubItems(7).Text = "-5") Then
-            Module1.fMain.TB2数量表上下移動.Text = "断面表移動" & vbCrLf & "（▼５上移動）"
+            Module1.fMain.TB2数量表上下移動.Text = "断面表移動" & vbCrLf & "（▼５下移動）"
             Module1.fMain.TB2数量表上下移動.ForeColor = Color.Magenta
             Module1.fMain.数量表下５.Checked = True
         End If

@@ -633,35 +633,35 @@ Partial Class frmMain
         Me.数量表下１.ForeColor = System.Drawing.Color.Maroon
         Me.数量表下１.Name = "数量表下１"
         Me.数量表下１.Tag = "-1"
-        Me.数量表下１.Text = "（▼１上移動）"
+        Me.数量表下１.Text = "（▼１下移動）"
         '
         '数量表下２
         '
         Me.数量表下２.ForeColor = System.Drawing.Color.DarkGreen
         Me.数量表下２.Name = "数量表下２"
         Me.数量表下２.Tag = "-2"
-        Me.数量表下２.Text = "（▼２上移動）"
+        Me.数量表下２.Text = "（▼２下移動）"
         '
         '数量表下３
         '
         Me.数量表下３.ForeColor = System.Drawing.Color.Teal
         Me.数量表下３.Name = "数量表下３"
         Me.数量表下３.Tag = "-3"
-        Me.数量表下３.Text = "（▼３上移動）"
+        Me.数量表下３.Text = "（▼３下移動）"
         '
         '数量表下４
         '
         Me.数量表下４.ForeColor = System.Drawing.Color.DodgerBlue
         Me.数量表下４.Name = "数量表下４"
         Me.数量表下４.Tag = "-4"
-        Me.数量表下４.Text = "（▼４上移動）"
+        Me.数量表下４.Text = "（▼４下移動）"
         '
         '数量表下５
         '
         Me.数量表下５.ForeColor = System.Drawing.Color.Magenta
         Me.数量表下５.Name = "数量表下５"
         Me.数量表下５.Tag = "-5"
-        Me.数量表下５.Text = "（▼５上移動）"
+        Me.数量表下５.Text = "（▼５下移動）"
         '
         'ToolStripSeparator31
         '

@@ -292,27 +292,27 @@ Partial Public Class frmデータシート
                 fMain.数量表移動０.Checked = True
 
             ElseIf fデータ.LV基本.Items(1).SubItems(7).Text = "-1" Then ' データシート明細表
-                fMain.TB2数量表上下移動.Text = "断面表移動" & vbCrLf & "（▼１上移動）"
+                fMain.TB2数量表上下移動.Text = "断面表移動" & vbCrLf & "（▼１下移動）"
                 fMain.TB2数量表上下移動.ForeColor = Color.Maroon
                 fMain.数量表下１.Checked = True
 
             ElseIf fデータ.LV基本.Items(1).SubItems(7).Text = "-2" Then ' データシート明細表
-                fMain.TB2数量表上下移動.Text = "断面表移動" & vbCrLf & "（▼２上移動）"
+                fMain.TB2数量表上下移動.Text = "断面表移動" & vbCrLf & "（▼２下移動）"
                 fMain.TB2数量表上下移動.ForeColor = Color.DarkGreen
                 fMain.数量表下２.Checked = True
 
             ElseIf fデータ.LV基本.Items(1).SubItems(7).Text = "-3" Then ' データシート明細表
-                fMain.TB2数量表上下移動.Text = "断面表移動" & vbCrLf & "（▼３上移動）"
+                fMain.TB2数量表上下移動.Text = "断面表移動" & vbCrLf & "（▼３下移動）"
                 fMain.TB2数量表上下移動.ForeColor = Color.Teal
                 fMain.数量表下３.Checked = True
 
             ElseIf fデータ.LV基本.Items(1).SubItems(7).Text = "-4" Then ' データシート明細表
-                fMain.TB2数量表上下移動.Text = "断面表移動" & vbCrLf & "（▼４上移動）"
+                fMain.TB2数量表上下移動.Text = "断面表移動" & vbCrLf & "（▼４下移動）"
                 fMain.TB2数量表上下移動.ForeColor = Color.DodgerBlue
                 fMain.数量表下４.Checked = True
 
             ElseIf fデータ.LV基本.Items(1).SubItems(7).Text = "-5" Then ' データシート明細表
-                fMain.TB2数量表上下移動.Text = "断面表移動" & vbCrLf & "（▼５上移動）"
+                fMain.TB2数量表上下移動.Text = "断面表移動" & vbCrLf & "（▼５下移動）"
                 fMain.TB2数量表上下移動.ForeColor = Color.Magenta
                 fMain.数量表下５.Checked = True
             End If
