@@ -1485,11 +1485,11 @@ L2:
 
                 X1 = Math.Round(X + 141.75 + 距離計, 3)
                 X2 = X1 + 単距離
-                ' The band maps percent to y as Y - 31.5 + 4 * percent, so positive values plot
-                ' lower. Example: 6 plots at Y - 7.5, 3 at Y - 19.5, -6 at Y - 55.5, matching the
-                ' labels at 2268.
-                Y1 = Math.Round(Y - 31.5 + (勾配左 * 4), 3)
-                Y2 = Math.Round(Y - 31.5 + (勾配左A * 4), 3)
+                ' The band maps percent to y as Y - 31.5 + 5.25 * percent, so positive values plot
+                ' lower. Example: 6 plots at Y, 3 at Y - 15.75, -6 at Y - 63, matching the
+                ' guides and the labels at 2268.
+                Y1 = Math.Round(Y - 31.5 + (勾配左 * 5.25), 3)
+                Y2 = Math.Round(Y - 31.5 + (勾配左A * 5.25), 3)
                 ' A "0" text in column 148 or 149 of row c suppresses the line, though the values
                 ' above are still computed.
                 If fデータ.ListView1.Items(c).SubItems(148).Text = "0" Or fデータ.ListView1.Items(c).SubItems(149).Text = "0" Then
@@ -1540,8 +1540,8 @@ L2:
 
                 X1 = Math.Round(X + 141.75 + 距離計, 3)
                 X2 = X1 + 単距離
-                Y1 = Math.Round(Y - 31.5 + (勾配右 * 4), 3)
-                Y2 = Math.Round(Y - 31.5 + (勾配右A * 4), 3)
+                Y1 = Math.Round(Y - 31.5 + (勾配右 * 5.25), 3)
+                Y2 = Math.Round(Y - 31.5 + (勾配右A * 5.25), 3)
                 If fデータ.ListView1.Items(c).SubItems(150).Text = "0" Or fデータ.ListView1.Items(c).SubItems(151).Text = "0" Then
                 Else
                     e.Graphics.DrawLine(pn2, X1, Y1, X2, Y2)       '傾斜線
@@ -2991,5 +2991,6 @@ L6:
 
         Next
 
+        sf.Dispose()
     End Sub
 End Class
