@@ -22,6 +22,8 @@ Public Class データシートTests
                       "縦断計画高（センター・路肩）>勾配計画>1>縦断計画高（センター・路肩）",
                       "横断中間点計画高>横断図>2>HS切削＆オーバーレイ|横断中間点計画高",
                       "バーチカル>縦断図>1>frmバーチカル"}, 結果)
+        ' The gradient step disables the sheet number; the views after it enable it again.
+        Assert.True(f.TB2番号.Enabled)
         f.Close()
     End Sub
 
@@ -64,7 +66,14 @@ Public Class データシートTests
     Sub 縦断作図設定の決定で測点ごとの図面が数えられる()
         Dim f = 主画面()
         測点を入れる(20)
-        モーダル(Sub() f.TB1縦断作図設定.PerformClick(), Sub(d) CType(d, frm縦断計画).btn決定.PerformClick())
+        ' A zero scale written as 0.0 is refused like "0", so the count keeps the scale 500.
+        モーダル(Sub() f.TB1縦断作図設定.PerformClick(),
+              Sub(d)
+                  Dim s As frm縦断計画 = d
+                  s.TextBox26.Text = "0.0"
+                  Assert.Equal({"HS切削＆オーバーレイ:入力にミス（数字以外）があります"}, モーダル(Sub() 発生(s.TextBox26, "OnKeyPress", New KeyPressEventArgs(Chr(13)))))
+                  s.btn決定.PerformClick()
+              End Sub)
         Assert.Equal("1A", fデータ.ListView1.Items(15).SubItems(161).Text)
         Assert.Equal("2B", fデータ.ListView1.Items(16).SubItems(161).Text)
         Assert.Equal({"2", "16", "4"}, {fデータ.LV基本.Items(3).SubItems(6).Text, fデータ.LV基本.Items(3).SubItems(13).Text, fデータ.LV基本.Items(3).SubItems(14).Text})

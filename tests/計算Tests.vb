@@ -41,8 +41,12 @@ Public Class 計算Tests
                   発生(v.LVﾊﾞｰﾁｶﾙ, "OnClick", EventArgs.Empty)
                   v.TextBox1.Text = "40"
                   モーダル(Sub() 発生(v.TextBox1, "OnKeyPress", New KeyPressEventArgs(Chr(13))))
+                  ' 100 m is longer than the 80 m room and is refused; the grid keeps the 40 m curve.
+                  v.TextBox1.Text = "100"
+                  モーダル(Sub() 発生(v.TextBox1, "OnKeyPress", New KeyPressEventArgs(Chr(13))))
               End Sub)
         Assert.Equal("4000", fデータ.ListView1.Items(2).SubItems(204).Text)
+        Assert.Equal("20.000", fデータ.ListView1.Items(1).SubItems(209).Text)
         f.Close()
     End Sub
 
