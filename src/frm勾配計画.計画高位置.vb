@@ -4,7 +4,7 @@ Partial Public Class frm勾配計画
     Private Sub btn再表示_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn再表示.MouseEnter
         ' This is the hover colour. MouseLeave restores a fixed colour, not whatever was in place
         ' before.
-        btn再表示.BackColor = Color.FromArgb(CType(CType(180, Byte), Integer), CType(CType(220, Byte), Integer), CType(CType(255, Byte), Integer))
+        btn再表示.BackColor = Color.FromArgb(180, 220, 255)
     End Sub
 
     Private Sub btn再表示_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn再表示.MouseLeave
@@ -20,7 +20,7 @@ Partial Public Class frm勾配計画
     End Sub
 
     Private Sub btn横断一括_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn横断一括.MouseEnter
-        btn横断一括.BackColor = Color.FromArgb(CType(CType(180, Byte), Integer), CType(CType(220, Byte), Integer), CType(CType(255, Byte), Integer))
+        btn横断一括.BackColor = Color.FromArgb(180, 220, 255)
     End Sub
 
     Private Sub btn横断一括_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn横断一括.MouseLeave
@@ -41,7 +41,7 @@ Partial Public Class frm勾配計画
     End Sub
 
     Private Sub btn計画高削除_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn計画高削除.MouseEnter
-        btn計画高削除.BackColor = Color.FromArgb(CType(CType(180, Byte), Integer), CType(CType(220, Byte), Integer), CType(CType(255, Byte), Integer))
+        btn計画高削除.BackColor = Color.FromArgb(180, 220, 255)
     End Sub
 
     Private Sub btn計画高削除_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn計画高削除.MouseLeave
@@ -300,11 +300,11 @@ Partial Public Class frm勾配計画
     End Sub
  
     Private Sub RadioButton9_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton9.MouseEnter
-        RadioButton9.BackColor = Color.FromArgb(CType(CType(180, Byte), Integer), CType(CType(220, Byte), Integer), CType(CType(255, Byte), Integer))
+        RadioButton9.BackColor = Color.FromArgb(180, 220, 255)
     End Sub
 
     Private Sub RadioButton9_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton9.MouseLeave
-        RadioButton9.BackColor = Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        RadioButton9.BackColor = Color.FromArgb(192, 255, 192)
     End Sub
 
 
@@ -391,11 +391,11 @@ Partial Public Class frm勾配計画
     End Sub
 
     Private Sub RadioButton10_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton10.MouseEnter
-        RadioButton10.BackColor = Color.FromArgb(CType(CType(180, Byte), Integer), CType(CType(220, Byte), Integer), CType(CType(255, Byte), Integer))
+        RadioButton10.BackColor = Color.FromArgb(180, 220, 255)
     End Sub
 
     Private Sub RadioButton10_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton10.MouseLeave
-        RadioButton10.BackColor = Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        RadioButton10.BackColor = Color.FromArgb(192, 255, 192)
     End Sub
 
     ''' <summary>
@@ -464,11 +464,11 @@ Partial Public Class frm勾配計画
     End Sub
 
     Private Sub RadioButton1_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton1.MouseEnter
-        RadioButton1.BackColor = Color.FromArgb(CType(CType(180, Byte), Integer), CType(CType(220, Byte), Integer), CType(CType(255, Byte), Integer))
+        RadioButton1.BackColor = Color.FromArgb(180, 220, 255)
     End Sub
 
     Private Sub RadioButton1_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton1.MouseLeave
-        RadioButton1.BackColor = Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        RadioButton1.BackColor = Color.FromArgb(192, 255, 192)
     End Sub
 
 
@@ -534,11 +534,11 @@ Partial Public Class frm勾配計画
     End Sub
 
     Private Sub RadioButton11_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton11.MouseEnter
-        RadioButton11.BackColor = Color.FromArgb(CType(CType(180, Byte), Integer), CType(CType(220, Byte), Integer), CType(CType(255, Byte), Integer))
+        RadioButton11.BackColor = Color.FromArgb(180, 220, 255)
     End Sub
 
     Private Sub RadioButton11_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton11.MouseLeave
-        RadioButton11.BackColor = Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        RadioButton11.BackColor = Color.FromArgb(192, 255, 192)
 
     End Sub
 

@@ -389,7 +389,7 @@ Partial Public Class frm縦断計画
     Private Sub btn縦断標準設定_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn縦断標準設定.MouseEnter
         ' This is the same highlight colour, FromArgb(180, 220, 255), that the other buttons use.
         ' MouseLeave puts back WhiteSmoke.
-        btn縦断標準設定.BackColor = Color.FromArgb(CType(CType(180, Byte), Integer), CType(CType(220, Byte), Integer), CType(CType(255, Byte), Integer))
+        btn縦断標準設定.BackColor = Color.FromArgb(180, 220, 255)
     End Sub
 
     Private Sub btn縦断標準設定_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn縦断標準設定.MouseLeave
