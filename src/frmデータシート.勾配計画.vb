@@ -156,6 +156,8 @@ Partial Public Class frmデータシート
                 End If
                 keikaku = ListView1.Items.Item(i).SubItems(150).Text
             End If
+            ' A blank ground counts as "0", no ground, here and below.
+            If jiban = "" Then jiban = "0"
             X1 = Math.Round(X + 7.875 * 18 + 距離計A, 3)
             X2 = X1
 
@@ -209,6 +211,7 @@ Partial Public Class frmデータシート
                     End If
                     keikakuA = ListView1.Items.Item(i - 1).SubItems(150).Text
                 End If
+                If jibanA = "" Then jibanA = "0"
 
                 'データが0なら部材を表示しない
                 If fデータ.LV基本.Items(3).SubItems(10).Text = "1" Then
@@ -234,8 +237,7 @@ Partial Public Class frmデータシート
                 Y2 = Math.Round(Y - 400 - (CSng(jiban) - CSng(fデータ.LV基本.Items(3).SubItems(12).Text)) * 7.875 * tate, 3)
                 e.Graphics.DrawLine(青線2, X1, Y1, X2, Y2)
 L0:
-                ' Only the current station's plan value is checked for blank or "0". The previous
-                ' one is not.
+                ' The plan line needs a plan value other than blank or "0" at both stations.
                 If fデータ.LV基本.Items(3).SubItems(10).Text = "1" Then
                     If ListView1.Items.Item(i).SubItems(148).Text = "" Or ListView1.Items.Item(i).SubItems(148).Text = "0" Then
                         GoTo L2
@@ -252,6 +254,9 @@ L0:
                     If ListView1.Items.Item(i).SubItems(150).Text = "" Or ListView1.Items.Item(i).SubItems(150).Text = "0" Then
                         GoTo L2
                     End If
+                End If
+                If keikakuA = "" Or keikakuA = "0" Then
+                    GoTo L2
                 End If
                 X1 = Math.Round(X + 7.875 * 18 + 距離計, 3)
                 X2 = X1 + 単距離
@@ -366,11 +371,11 @@ L2:
 
             With e.Graphics
 
-                If ListView1.Items(i).SubItems(6).Text = "0" Then
-                    ' Label anchors use column 6, or column 24 when column 6 is "0", not the
-                    ' selected side's ground. The anchor sits 7.875 units left of the segment end.
-                    ' Offsets: +100 for the station name, -10 for fill depth, -70 for ground, -140
-                    ' for plan.
+                If ListView1.Items(i).SubItems(6).Text = "0" Or ListView1.Items(i).SubItems(6).Text = "" Then
+                    ' Label anchors use column 6, or column 24 when column 6 is blank or "0", not
+                    ' the selected side's ground. The anchor sits 7.875 units left of the segment
+                    ' end. Offsets: +100 for the station name, -10 for fill depth, -70 for ground,
+                    ' -140 for plan.
                     .TranslateTransform(Math.Round(X + 7.875 * 17 + 距離計 + 単距離, 3), Math.Round(Y - 400 - (CSng(ListView1.Items(i).SubItems(24).Text) - CSng(fデータ.LV基本.Items(3).SubItems(12).Text)) * 7.875 * tate + 100, 3))
                 Else
                     .TranslateTransform(Math.Round(X + 7.875 * 17 + 距離計 + 単距離, 3), Math.Round(Y - 400 - (CSng(ListView1.Items(i).SubItems(6).Text) - CSng(fデータ.LV基本.Items(3).SubItems(12).Text)) * 7.875 * tate + 100, 3))
@@ -420,10 +425,11 @@ L2:
                 End If
                 keikaku = ListView1.Items.Item(i).SubItems(150).Text
             End If
+            If jiban = "" Then jiban = "0"
 
             With e.Graphics
 
-                If ListView1.Items(i).SubItems(6).Text = "0" Then
+                If ListView1.Items(i).SubItems(6).Text = "0" Or ListView1.Items(i).SubItems(6).Text = "" Then
                     .TranslateTransform(Math.Round(X + 7.875 * 17 + 距離計 + 単距離, 3), Math.Round(Y - 400 - (CSng(ListView1.Items(i).SubItems(24).Text) - CSng(fデータ.LV基本.Items(3).SubItems(12).Text)) * 7.875 * tate - 70, 3))
                 Else
                     .TranslateTransform(Math.Round(X + 7.875 * 17 + 距離計 + 単距離, 3), Math.Round(Y - 400 - (CSng(ListView1.Items(i).SubItems(6).Text) - CSng(fデータ.LV基本.Items(3).SubItems(12).Text)) * 7.875 * tate - 70, 3))
@@ -440,7 +446,7 @@ L2:
 
 
             With e.Graphics
-                If ListView1.Items(i).SubItems(6).Text = "0" Then
+                If ListView1.Items(i).SubItems(6).Text = "0" Or ListView1.Items(i).SubItems(6).Text = "" Then
                     .TranslateTransform(Math.Round(X + 7.875 * 17 + 距離計 + 単距離, 3), Math.Round(Y - 400 - (CSng(ListView1.Items(i).SubItems(24).Text) - CSng(fデータ.LV基本.Items(3).SubItems(12).Text)) * 7.875 * tate - 140, 3))
                 Else
                     .TranslateTransform(Math.Round(X + 7.875 * 17 + 距離計 + 単距離, 3), Math.Round(Y - 400 - (CSng(ListView1.Items(i).SubItems(6).Text) - CSng(fデータ.LV基本.Items(3).SubItems(12).Text)) * 7.875 * tate - 140, 3))
@@ -455,11 +461,15 @@ L2:
             End With
 
             ' Plan minus ground, times 1000, rounded to a whole number. For example, 12.345 and
-            ' 12.100 give 245. A plan below ground gives a negative value.
-            morido = CStr(Math.Round(((CSng(keikaku) - CSng(jiban)) * 1000), 0))
+            ' 12.100 give 245. A plan below ground gives a negative value, and no plan gives 0.
+            If keikaku = "" Then
+                morido = "0"
+            Else
+                morido = CStr(Math.Round(((CSng(keikaku) - CSng(jiban)) * 1000), 0))
+            End If
 
             With e.Graphics
-                If ListView1.Items(i).SubItems(6).Text = "0" Then
+                If ListView1.Items(i).SubItems(6).Text = "0" Or ListView1.Items(i).SubItems(6).Text = "" Then
                     .TranslateTransform(Math.Round(X + 7.875 * 17 + 距離計 + 単距離, 3), Math.Round(Y - 400 - (CSng(ListView1.Items(i).SubItems(24).Text) - CSng(fデータ.LV基本.Items(3).SubItems(12).Text)) * 7.875 * tate - 10, 3))
                 Else
                     .TranslateTransform(Math.Round(X + 7.875 * 17 + 距離計 + 単距離, 3), Math.Round(Y - 400 - (CSng(ListView1.Items(i).SubItems(6).Text) - CSng(fデータ.LV基本.Items(3).SubItems(12).Text)) * 7.875 * tate - 10, 3))

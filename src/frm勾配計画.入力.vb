@@ -55,8 +55,12 @@ Partial Public Class frm勾配計画
                 .SubItems.Add(keikaku)
                 .SubItems.Add(jiban)
                 ' Depth is the level difference times 1000, rounded to a whole number: planned
-                ' 10.250 and ground 10.205 give 45.
-                .SubItems.Add(Math.Round(((CSng(keikaku) - CSng(jiban)) * 1000), 0))
+                ' 10.250 and ground 10.205 give 45. A row without ground gives 0.
+                If jiban = "" Then
+                    .SubItems.Add("0")
+                Else
+                    .SubItems.Add(Math.Round(((CSng(keikaku) - CSng(jiban)) * 1000), 0))
+                End If
                 .SubItems.Add(勾配高1)
 
                 Dim narabi1塗厚 As Double = fデータ.ListView1.Items(i).SubItems(205).Text
@@ -146,7 +150,6 @@ Partial Public Class frm勾配計画
     Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox1.KeyPress
         Dim Zni As Integer
 
-        Zni = ListView1.SelectedItems(0).Index
         n = fデータ.LV基本.Items(1).SubItems(1).Text
         ' From here on any failure, such as a non-numeric entry at the conversion below, shows the
         ' input-error message and leaves the row unchanged from that point.
@@ -154,6 +157,7 @@ Partial Public Class frm勾配計画
         If AscW(e.KeyChar) = 13 Then '改行コード（エンター）の判断
 
             If ListView1.SelectedItems.Count > 0 Then
+                Zni = ListView1.SelectedItems(0).Index
                 ' An empty or "0" entry clears the slope height and restores the NP or PH mark
                 ' from the ground level.
                 If TextBox1.Text = Nothing Or TextBox1.Text = "0" Then
@@ -207,13 +211,13 @@ L0:
     Private Sub TextBox3_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox3.KeyPress
         Dim Zni As Integer
 
-        Zni = ListView1.SelectedItems(0).Index
         n = fデータ.LV基本.Items(1).SubItems(1).Text
 
         On Error GoTo L0
         If AscW(e.KeyChar) = 13 Then '改行コード（エンター）の判断
 
             If ListView1.SelectedItems.Count > 0 Then
+                Zni = ListView1.SelectedItems(0).Index
                 If TextBox3.Text = "" Or TextBox3.Text = "0" Then
                     ListView1.SelectedItems(0).SubItems(7).Text = ""
                     If ListView1.SelectedItems(0).SubItems(4).Text = "0" Then

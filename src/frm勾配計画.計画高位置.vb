@@ -414,12 +414,11 @@ Partial Public Class frm勾配計画
             ListView1.Items(i).SubItems(3).Text = keikaku
             ListView1.Items(i).SubItems(4).Text = jiban
 
-            ' An empty or "0" planned height gives a zero difference, so CSng never sees an empty
-            ' plan here. An empty existing height with a nonzero plan still throws
-            ' InvalidCastException.
+            ' An empty or "0" planned height, or an empty or "0" existing height, gives a zero
+            ' difference, so CSng never sees an empty value here.
             If keikaku = "" Or keikaku = "0" Then
                 Me.ListView1.Items(i).SubItems(5).Text = "0"
-            ElseIf Me.ListView1.Items(i).SubItems(4).Text = "0" Then
+            ElseIf Me.ListView1.Items(i).SubItems(4).Text = "0" Or jiban = "" Then
                 Me.ListView1.Items(i).SubItems(5).Text = "0"
             Else
                 Me.ListView1.Items(i).SubItems(5).Text = CStr(Math.Round((CSng(keikaku) - CSng(jiban)) * 1000, 0))
@@ -487,11 +486,11 @@ Partial Public Class frm勾配計画
 
             ListView1.Items(i).SubItems(3).Text = keikaku
             ListView1.Items(i).SubItems(4).Text = jiban
-            ' An empty or "0" planned height gives a zero difference. An empty existing height
-            ' with a nonzero plan still throws InvalidCastException.
+            ' An empty or "0" planned height, or an empty or "0" existing height, gives a zero
+            ' difference.
             If keikaku = "" Or keikaku = "0" Then
                 Me.ListView1.Items(i).SubItems(5).Text = "0"
-            ElseIf Me.ListView1.Items(i).SubItems(4).Text = "0" Then
+            ElseIf Me.ListView1.Items(i).SubItems(4).Text = "0" Or jiban = "" Then
                 Me.ListView1.Items(i).SubItems(5).Text = "0"
             Else
                 Me.ListView1.Items(i).SubItems(5).Text = CStr(Math.Round((CSng(keikaku) - CSng(jiban)) * 1000, 0))

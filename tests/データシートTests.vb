@@ -141,6 +141,12 @@ Public Class データシートTests
                 If p.Visible Then p.Refresh()
             Next
         Next
+        ' A station without plan heights leaves a gap in the grade plan's plan line.
+        モーダル(Sub() fデータ.Cmenu勾配.PerformClick())
+        For c = 148 To 151
+            fデータ.ListView1.Items(2).SubItems(c).Text = ""
+        Next
+        fデータ.Panel6.Refresh()
         RemoveHandler Application.ThreadException, 受け
         Assert.Empty(誤り)
         f.Close()

@@ -54,16 +54,29 @@ Public Class 計算Tests
     Sub 勾配に0を入れると行の勾配が消える()
         Dim f = 主画面()
         測点を入れる(5)
+        ' No.3 without ground at the left centre, the line the sheet starts on, has a depth of 0.
+        fデータ.ListView1.Items(3).SubItems(6).Text = ""
         Dim 勾配 As String = Nothing
+        Dim 行3 As String = Nothing
+        Dim 誤り As Exception = Nothing
         モーダル(Sub() fデータ.Cmenu勾配.PerformClick(),
               Sub(d)
                   Dim k As frm勾配計画 = d
+                  行3 = k.ListView1.Items(3).SubItems(1).Text & k.ListView1.Items(3).SubItems(5).Text
+                  ' Keys typed while no row is selected do nothing.
+                  k.ListView1.Items(0).Selected = False
+                  誤り = Record.Exception(Sub()
+                                           発生(k.TextBox1, "OnKeyPress", New KeyPressEventArgs("1"c))
+                                           発生(k.TextBox3, "OnKeyPress", New KeyPressEventArgs("1"c))
+                                       End Sub)
                   k.ListView1.Items(1).Selected = True
                   k.TextBox3.Text = "0"
                   発生(k.TextBox3, "OnKeyPress", New KeyPressEventArgs(Chr(13)))
                   勾配 = k.ListView1.Items(1).SubItems(7).Text
               End Sub)
         Assert.Equal("", 勾配)
+        Assert.Equal("PH0", 行3)
+        Assert.Null(誤り)
         f.Close()
     End Sub
 
