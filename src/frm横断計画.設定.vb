@@ -289,13 +289,20 @@ Partial Public Class frm横断計画
     ''' </summary>
     Private Sub btn決定_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn決定.Click
 
+        ' A scale that is empty or not a number is refused before anything is written, and the
+        ' form stays open.
+        If IsNumeric(TextBox21.Text) = False Or IsNumeric(TextBox22.Text) = False Then
+            MessageBox.Show("入力にミス（数字以外）があります", "HS切削＆オーバーレイ",
+                               System.Windows.Forms.MessageBoxButtons.OK,
+                                  System.Windows.Forms.MessageBoxIcon.Error)
+            Exit Sub
+        End If
+
         '基本情報
         fデータ.LV基本.Items(2).SubItems(1).Text = TextBox21.Text
         fデータ.LV基本.Items(2).SubItems(2).Text = TextBox22.Text
-        ' Stores 500 divided by the entered scale, so 100 gives 5 and 50 gives 10. Text that is
-        ' empty or not a number throws here, after SubItems 1 and 2 are already written, so
-        ' nothing after this line is saved and the form stays open. A scale of 0 does not throw,
-        ' because Double division yields infinity.
+        ' Stores 500 divided by the entered scale, so 100 gives 5 and 50 gives 10. A scale of 0
+        ' does not throw, because Double division yields infinity.
         fデータ.LV基本.Items(2).SubItems(3).Text = CStr(500 / CDbl(TextBox21.Text))
         fデータ.LV基本.Items(2).SubItems(4).Text = CStr(500 / CDbl(TextBox22.Text))
 

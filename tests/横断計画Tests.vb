@@ -55,8 +55,11 @@ Public Class 横断計画Tests
         Dim f = 横断計画(Sub(g)
                          g.TextBox21.Text = "abc"
                          通知 = モーダル(Sub() 発生(g.TextBox21, "OnKeyPress", New KeyPressEventArgs(Chr(13))))
+                         ' 決定 with an emptied vertical scale stores nothing either.
+                         g.TextBox22.Text = ""
+                         通知.AddRange(モーダル(Sub() g.btn決定.PerformClick()))
                      End Sub)
-        Assert.Equal({"HS切削＆オーバーレイ:入力にミス（数字以外）があります"}, 通知)
+        Assert.Equal({"HS切削＆オーバーレイ:入力にミス（数字以外）があります", "HS切削＆オーバーレイ:入力にミス（数字以外）があります"}, 通知)
         Assert.Equal("200", fデータ.LV基本.Items(2).SubItems(1).Text)
         Assert.Equal("100", f.TextBox21.Text)
         m.Close()
